@@ -1,0 +1,59 @@
+Partial Class form10
+	Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナにより生成されたコード "
+	Public WithEvents FldVelCheck As System.Windows.Forms.CheckBox
+	Public WithEvents FldVelCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents FldVelCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents _Label1_4 As System.Windows.Forms.Label
+	Public WithEvents Frame4 As System.Windows.Forms.GroupBox
+	Public WithEvents LiningVelCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents LiningVelCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents LiningVelInput As System.Windows.Forms.TextBox
+	Public WithEvents LiningVelCheck As System.Windows.Forms.CheckBox
+	Public WithEvents _Label1_3 As System.Windows.Forms.Label
+	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents ReadParameter As System.Windows.Forms.Button
+	Public WithEvents SetParameter As System.Windows.Forms.Button
+	Public WithEvents PipeVelInput As System.Windows.Forms.TextBox
+	Public WithEvents PipeVelCheck As System.Windows.Forms.CheckBox
+	Public WithEvents PipeVelCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents PipeVelCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents _Label1_2 As System.Windows.Forms.Label
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents RepeatPRFCheck As System.Windows.Forms.CheckBox
+	Public WithEvents Frame14 As System.Windows.Forms.GroupBox
+	Public WithEvents chkCheck As System.Windows.Forms.CheckBox
+	Public WithEvents cmbSensorMode As System.Windows.Forms.ComboBox
+	Public WithEvents chkSensorMode As System.Windows.Forms.CheckBox
+	Public WithEvents Frame21 As System.Windows.Forms.GroupBox
+	Public WithEvents WedgeVelCheck As System.Windows.Forms.CheckBox
+	Public WithEvents WedgeVelCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents WedgeVelCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents WedgeVelInput As System.Windows.Forms.TextBox
+	Public WithEvents _Label1_0 As System.Windows.Forms.Label
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents chkFluidTemp As System.Windows.Forms.CheckBox
+	Public WithEvents txtFluidTemp As System.Windows.Forms.TextBox
+	Public WithEvents _Frame8_10 As System.Windows.Forms.GroupBox
+	Public WithEvents CmbSensorKind As System.Windows.Forms.ComboBox
+	Public WithEvents chkSensorKind As System.Windows.Forms.CheckBox
+	Public WithEvents Frame16 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents CmdGraphSet As System.Windows.Forms.Button
+	Public WithEvents DispdataFlowOption As System.Windows.Forms.RadioButton
+	Public WithEvents DispdataPowerOption As System.Windows.Forms.RadioButton
+	Public WithEvents DispdataSTDOption As System.Windows.Forms.RadioButton
+	Public WithEvents Frame19 As System.Windows.Forms.GroupBox
+	Public WithEvents txtRyuryo_Disp As System.Windows.Forms.TextBox
+	Public WithEvents _optSyunji_1 As System.Windows.Forms.RadioButton
+	Public WithEvents _optSyunji_0 As System.Windows.Forms.RadioButton
+	Public WithEvents lblUnit_Data As System.Windows.Forms.Label
+	Public WithEvents fraSyunji As System.Windows.Forms.GroupBox
+	Public WithEvents chkOffset As System.Windows.Forms.CheckBox
+	Public WithEvents chkDemo_Sel As System.Windows.Forms.CheckBox
+	Public WithEvents chkDemo As System.Windows.Forms.CheckBox
+	Public WithEvents cmdDemo As System.Windows.Forms.Button
+	Public WithEvents fraDemo As System.Windows.Forms.GroupBox
+	Public WithEvents RAS As System.Windows.Forms.TextBox
+#End Region 
+End Class

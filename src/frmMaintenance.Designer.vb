@@ -1,0 +1,64 @@
+Partial Class frmMaintenance
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents OpenTimeRInput As System.Windows.Forms.TextBox
+	Public WithEvents WindowTimeCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents WindowTimeCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents OpenTimeFInput As System.Windows.Forms.TextBox
+	Public WithEvents _Label1_3 As System.Windows.Forms.Label
+	Public WithEvents _Label1_2 As System.Windows.Forms.Label
+	Public WithEvents _Label2_0 As System.Windows.Forms.Label
+	Public WithEvents Label5 As System.Windows.Forms.Label
+	Public WithEvents _Frame8_0 As System.Windows.Forms.GroupBox
+	Public WithEvents SaturateLevelCheck As System.Windows.Forms.CheckBox
+	Public WithEvents MeasureMethodCheck As System.Windows.Forms.CheckBox
+	Public WithEvents MeasureMethodCombo As System.Windows.Forms.ComboBox
+	Public WithEvents ReceiveBalanceCheck As System.Windows.Forms.CheckBox
+	Public WithEvents SendPatternCheck As System.Windows.Forms.CheckBox
+	Public WithEvents SendPatternCombo As System.Windows.Forms.ComboBox
+	Public WithEvents AgcReverseInput As System.Windows.Forms.TextBox
+	Public WithEvents AgcCtlManualOption As System.Windows.Forms.RadioButton
+	Public WithEvents AgcCtlAutoOption As System.Windows.Forms.RadioButton
+	Public WithEvents AgcForwardInput As System.Windows.Forms.TextBox
+	Public WithEvents AgcCheck As System.Windows.Forms.CheckBox
+	Public WithEvents _lblGain_1 As System.Windows.Forms.Label
+	Public WithEvents _lblGain_0 As System.Windows.Forms.Label
+	Public WithEvents Label6 As System.Windows.Forms.Label
+	Public WithEvents Label7 As System.Windows.Forms.Label
+	Public WithEvents _Frame8_1 As System.Windows.Forms.GroupBox
+	Public WithEvents ReceivePeakCheck As System.Windows.Forms.CheckBox
+	Public WithEvents lblTRWaitTim As System.Windows.Forms.Label
+	Public WithEvents _Label1_0 As System.Windows.Forms.Label
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents chkCheck As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+	Public WithEvents lbRAS As System.Windows.Forms.Label
+	Public WithEvents CorrelationChart2D As System.Windows.Forms.PictureBox
+	Public WithEvents ProfileStopButton As System.Windows.Forms.Button
+	Public WithEvents ProfileStartButton As System.Windows.Forms.Button
+	Public WithEvents ProfileSaveButton As System.Windows.Forms.Button
+	Public WithEvents Frame19 As System.Windows.Forms.GroupBox
+	Public WithEvents CycleTimer As System.Windows.Forms.Timer
+	Public WithEvents txtRAS As System.Windows.Forms.TextBox
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents SetParameter2 As System.Windows.Forms.Button
+	Public WithEvents ReadParameter2 As System.Windows.Forms.Button
+	Public WithEvents SaveParameter2 As System.Windows.Forms.Button
+	Public WithEvents chkCheck2 As System.Windows.Forms.CheckBox
+	Public WithEvents txtDInCheck As System.Windows.Forms.TextBox
+	Public WithEvents chkDInCheck As System.Windows.Forms.CheckBox
+	Public WithEvents lbDInCheck As System.Windows.Forms.Label
+	Public WithEvents lbCH1 As System.Windows.Forms.Label
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents txtIInCheck As System.Windows.Forms.TextBox
+	Public WithEvents RdoCH2 As System.Windows.Forms.RadioButton
+	Public WithEvents RdoCH1 As System.Windows.Forms.RadioButton
+	Public WithEvents chkIInCheck As System.Windows.Forms.CheckBox
+	Public WithEvents lbIInCheck As System.Windows.Forms.Label
+	Public WithEvents grpIInCheck As System.Windows.Forms.GroupBox
+	Public WithEvents grpAnalogIn As System.Windows.Forms.GroupBox
+	Public WithEvents txtTrac As System.Windows.Forms.TextBox
+	Public WithEvents txtTestData As System.Windows.Forms.TextBox
+#End Region 
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmSiteSetting
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents FLUID_S_V As System.Windows.Forms.CheckBox
+	Public WithEvents KIND_OF_FLUIDCombo As System.Windows.Forms.ComboBox
+	Public WithEvents FLUID_S_VText As System.Windows.Forms.TextBox
+	Public WithEvents VISCOSITY As System.Windows.Forms.CheckBox
+	Public WithEvents VISCOSITYText As System.Windows.Forms.TextBox
+	Public WithEvents SENSOR_SPACINGText As System.Windows.Forms.TextBox
+	Public WithEvents WALL_THICKNESS As System.Windows.Forms.CheckBox
+	Public WithEvents WALL_THICKNESSText As System.Windows.Forms.TextBox
+	Public WithEvents SENSOR_SPACINGCheck As System.Windows.Forms.CheckBox
+	Public WithEvents Label4 As System.Windows.Forms.Label
+	Public WithEvents _Label3_0 As System.Windows.Forms.Label
+	Public WithEvents _Label8_0 As System.Windows.Forms.Label
+	Public WithEvents _Label12_0 As System.Windows.Forms.Label
+	Public WithEvents _Label1_0 As System.Windows.Forms.Label
+	Public WithEvents _Label2_0 As System.Windows.Forms.Label
+	Public WithEvents _Label5_0 As System.Windows.Forms.Label
+	Public WithEvents _Label8_1 As System.Windows.Forms.Label
+	Public WithEvents _Label1_1 As System.Windows.Forms.Label
+	Public WithEvents _Frame8_0 As System.Windows.Forms.GroupBox
+	Public WithEvents SENSOR_TYPECombo As System.Windows.Forms.ComboBox
+	Public WithEvents SENSOR_TYPE As System.Windows.Forms.CheckBox
+	Public WithEvents TRANS_VOLTAGECombo As System.Windows.Forms.ComboBox
+	Public WithEvents SENSOR_MOUNTCombo As System.Windows.Forms.ComboBox
+	Public WithEvents SENSOR_MOUNT As System.Windows.Forms.CheckBox
+	Public WithEvents TRANS_VOLTAGE As System.Windows.Forms.CheckBox
+	Public WithEvents _Label8_2 As System.Windows.Forms.Label
+	Public WithEvents fraSensor As System.Windows.Forms.GroupBox
+	Public WithEvents CmdBtnClear As System.Windows.Forms.Button
+	Public WithEvents CmdBtnAdjust As System.Windows.Forms.Button
+	Public WithEvents _Frame8_3 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents chkCheck3 As System.Windows.Forms.CheckBox
+	Public WithEvents chkNetsuSekisan As System.Windows.Forms.CheckBox
+	Public WithEvents cmbNetsuSekisan As System.Windows.Forms.ComboBox
+	Public WithEvents _Frame8_6 As System.Windows.Forms.GroupBox
+	Public WithEvents cmbNetsuRyuryo As System.Windows.Forms.ComboBox
+	Public WithEvents chkNetsuRyuryo As System.Windows.Forms.CheckBox
+	Public WithEvents _Frame8_5 As System.Windows.Forms.GroupBox
+	Public WithEvents chkTemp As System.Windows.Forms.CheckBox
+	Public WithEvents cmbTemp As System.Windows.Forms.ComboBox
+	Public WithEvents _Frame8_4 As System.Windows.Forms.GroupBox
+	Public WithEvents cmbRyuryoSekisan As System.Windows.Forms.ComboBox
+	Public WithEvents chkRyuryoSekisan As System.Windows.Forms.CheckBox
+	Public WithEvents _Frame8_2 As System.Windows.Forms.GroupBox
+	Public WithEvents chkRyuryoUnit As System.Windows.Forms.CheckBox
+	Public WithEvents cmbRyuryoUnit As System.Windows.Forms.ComboBox
+	Public WithEvents _Frame8_1 As System.Windows.Forms.GroupBox
+	Public WithEvents grpOutUnit As System.Windows.Forms.GroupBox
+	Public WithEvents SPANText As System.Windows.Forms.TextBox
+	Public WithEvents SPAN As System.Windows.Forms.CheckBox
+	Public WithEvents ZEROText As System.Windows.Forms.TextBox
+	Public WithEvents ZERO As System.Windows.Forms.CheckBox
+	Public WithEvents _Label2_1 As System.Windows.Forms.Label
+	Public WithEvents _Label2_12 As System.Windows.Forms.Label
+#End Region 
+End Class

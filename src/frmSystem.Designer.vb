@@ -1,0 +1,56 @@
+Partial Class frmSystem
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form デザイナで生成されたコード "
+	Public WithEvents CmdCH24mA20 As System.Windows.Forms.Button
+	Public WithEvents ChkCH2AI As System.Windows.Forms.CheckBox
+	Public WithEvents Frame6 As System.Windows.Forms.GroupBox
+	Public WithEvents CH2AI_DEFINITIONFrame As System.Windows.Forms.GroupBox
+	Public WithEvents ChkCH1AI As System.Windows.Forms.CheckBox
+	Public WithEvents CmdCH14mA20 As System.Windows.Forms.Button
+	Public WithEvents Frame4 As System.Windows.Forms.GroupBox
+	Public WithEvents CmdCH11V5 As System.Windows.Forms.Button
+	Public WithEvents ChkCH1DI As System.Windows.Forms.CheckBox
+	Public WithEvents Frame5 As System.Windows.Forms.GroupBox
+	Public WithEvents grpInCH1 As System.Windows.Forms.GroupBox
+	Public WithEvents CH1AI_DEFINITIONFrame As System.Windows.Forms.GroupBox
+	Public WithEvents chkAI2 As System.Windows.Forms.CheckBox
+	Public WithEvents cmbAI2 As System.Windows.Forms.ComboBox
+	Public WithEvents _Frame8_9 As System.Windows.Forms.GroupBox
+	Public WithEvents chkAI1 As System.Windows.Forms.CheckBox
+	Public WithEvents cmbAI1 As System.Windows.Forms.ComboBox
+	Public WithEvents _Frame8_8 As System.Windows.Forms.GroupBox
+	Public WithEvents cmbAnalogIO As System.Windows.Forms.ComboBox
+	Public WithEvents chkAnalogIO As System.Windows.Forms.CheckBox
+	Public WithEvents grpAnalogIO As System.Windows.Forms.GroupBox
+	Public WithEvents grpIOSet As System.Windows.Forms.GroupBox
+	Public WithEvents chkSystemONOFF2 As System.Windows.Forms.CheckBox
+	Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+	Public WithEvents chkSystemONOFF3 As System.Windows.Forms.CheckBox
+	Public WithEvents chkMode As System.Windows.Forms.CheckBox
+	Public WithEvents cmbMode As System.Windows.Forms.ComboBox
+	Public WithEvents chkOperate As System.Windows.Forms.CheckBox
+	Public WithEvents cmbOperate As System.Windows.Forms.ComboBox
+	Public WithEvents chkNetsuKeisuu As System.Windows.Forms.CheckBox
+	Public WithEvents chkMeasRyuryo As System.Windows.Forms.CheckBox
+	Public WithEvents cmbMeasRyuryo As System.Windows.Forms.ComboBox
+	Public WithEvents chkSendTemp As System.Windows.Forms.CheckBox
+	Public WithEvents cmbSendTemp As System.Windows.Forms.ComboBox
+	Public WithEvents chkConfTemp1 As System.Windows.Forms.CheckBox
+	Public WithEvents chkReturnTemp As System.Windows.Forms.CheckBox
+	Public WithEvents cmbReturnTemp As System.Windows.Forms.ComboBox
+	Public WithEvents chkConfTemp2 As System.Windows.Forms.CheckBox
+	Public WithEvents txtNetsuKeisuu As System.Windows.Forms.TextBox
+	Public WithEvents txtConfTemp1 As System.Windows.Forms.TextBox
+	Public WithEvents txtConfTemp2 As System.Windows.Forms.TextBox
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents _SSTab1_TabPage2 As System.Windows.Forms.TabPage
+	Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+	Public WithEvents _StatusBar2_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _StatusBar2_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _StatusBar2_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _StatusBar2_Panel4 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents _StatusBar2_Panel5 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents StatusBar2 As System.Windows.Forms.StatusStrip
+	Public WithEvents Frame8 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+#End Region 
+End Class
