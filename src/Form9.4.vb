@@ -6,6 +6,9 @@ Partial Friend Class Form9
     Inherits System.Windows.Forms.Form
 
 #Region "データのセット(RAWGRAPH,RAWDATA)"
+    Private Class RawDataRecord
+    End Class
+
     Private Function SetRawData(ByRef strFileName As String) As Boolean
         Dim rtn As Boolean
         Dim intCount As ULong

@@ -2239,7 +2239,7 @@ Module ModFullRead
 				Read_Flow = False
 			End If
 			'2010/01/28 Start DQB対応
-			If frmMultiBeam.optMeasureD.Checked = True Then
+			If form10.optMeasureD.Checked = True Then
 				gtDop_Syosai_Disp.SokusenSelect.sData = "1"
 			Else
 				gtDop_Syosai_Disp.SokusenSelect.sData = "0"

@@ -93,9 +93,6 @@ Module Module1
 		Dim wMilliseconds As Short
 	End Structure
 
-	Public Declare Sub GetLocalTime Lib "kernel32" (ByRef lpSystemTime As SYSTEMTIME)
-	Public Declare Sub GetSystemTime Lib "kernel32" (ByRef lpSystemTime As SYSTEMTIME)
-	Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 	Public gfStartTime As SYSTEMTIME '   共ＭＥＭ                () As Long
 
@@ -342,8 +339,6 @@ Module Module1
 	Public Const Reverse As Short = 2
 	'2006.12.13 End
 
-	Declare Function GetShortPathName Lib "KERNEL32.DLL" Alias "GetShortPathNameA" (ByVal lpszLongPath As String, ByVal lpszShortPath As String, ByVal cchBuffer As Integer) As Integer
-	Declare Function GetTempPath Lib "KERNEL32.DLL" Alias "GetTempPathA" (ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
 	Public Sub short_to_long(ByRef strLongPathName As Object)
 		' The result goes to LNG_FILENAME; strLongPathName is only read.
 		Dim strName As String
@@ -355,17 +350,75 @@ Module Module1
 		LNG_FILENAME = Left(strShortPath.Value, InStr(strShortPath.Value, Chr(0)) - 1)
 	End Sub
 	'//  VB版 OK ■■■■■■■■■■■■■
-	Private Declare Function GetPrivateProfileInt Lib "kernel32" Alias "GetPrivateProfileIntA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
-	Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-	Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+
+	' 設定ファイル(DORVALIN.ini)の読み込みと書き込み
+	Private Function GetIniString(ByVal strSection As String, ByVal strKey As String, ByVal strDefault As String, ByVal strFileName As String) As String
+		Dim strBuf As String = New String(Chr(0), 255)
+		Return SetString(strBuf, strDefault, GetPrivateProfileString(strSection, strKey, strDefault, strBuf, Len(strBuf), strFileName))
+	End Function
+
+	''' <summary>
+	''' Loads the settings, the communication values and the measure screen's chart scale from strFileName.
+	''' INI_FILENAME names the file used from then on (strFileName itself when the key is missing).
+	''' </summary>
+	Public Sub SetUpData(ByVal strFileName As String, ByVal intMode As Short)
+		INI_FILENAME = GetIniString("SYSTEM", "INI_FILENAME", strFileName, strFileName)
+		INI_LANG_FLAG = GetPrivateProfileInt("SYSTEM", "LANG", 1, strFileName)
+		USER_INFO = GetIniString("SYSTEM", "USER", "", strFileName)
+		gstrCommStaitionNo = GetIniString("COMM", "STATION", "1", strFileName)
+		gintRetryNo = GetPrivateProfileInt("COMM", "RETRY", 2, strFileName)
+		RecvTimedOut = GetPrivateProfileInt("COMM", "TIMEOUT", 1000, strFileName)
+		gintCommSpeed = GetIniString("COMM", "SPEED", "19200", strFileName)
+		gstrCommParity = GetIniString("COMM", "PARITY", "N", strFileName)
+		gstrCommStopBit = GetIniString("COMM", "STOPBIT", "1", strFileName)
+		gtKeisoku_Disp.YScaleMax.sData = GetIniString("KEISOKU", "YMAX", "100", strFileName)
+		gtKeisoku_Disp.YScaleMin.sData = GetIniString("KEISOKU", "YMIN", "0", strFileName)
+		gtKeisoku_Disp.XScaleCycle.sData = GetIniString("KEISOKU", "CYCLE", "1", strFileName)
+		gtKeisoku_Disp.XScalePoint.sData = GetIniString("KEISOKU", "POINT", "100", strFileName)
+	End Sub
+
+	Public Sub SetUpUnit(ByVal strFileName As String)
+		UNIT_FLAG = GetPrivateProfileInt("UNIT", "UNIT", 0, strFileName)
+	End Sub
+
+	''' <summary>
+	''' Writes back what SetUpData loads, with the values now in force.
+	''' </summary>
+	Public Sub PutUpData(ByVal strFileName As String)
+		WritePrivateProfileString("SYSTEM", "INI_FILENAME", INI_FILENAME, strFileName)
+		WritePrivateProfileString("SYSTEM", "LANG", CStr(INI_LANG_FLAG), strFileName)
+		WritePrivateProfileString("SYSTEM", "USER", USER_INFO, strFileName)
+		WritePrivateProfileString("COMM", "STATION", gstrCommStaitionNo, strFileName)
+		WritePrivateProfileString("COMM", "RETRY", CStr(gintRetryNo), strFileName)
+		WritePrivateProfileString("COMM", "TIMEOUT", CStr(RecvTimedOut), strFileName)
+		WritePrivateProfileString("COMM", "SPEED", gintCommSpeed, strFileName)
+		WritePrivateProfileString("COMM", "PARITY", gstrCommParity, strFileName)
+		WritePrivateProfileString("COMM", "STOPBIT", gstrCommStopBit, strFileName)
+		WritePrivateProfileString("KEISOKU", "YMAX", gtKeisoku_Disp.YScaleMax.sData, strFileName)
+		WritePrivateProfileString("KEISOKU", "YMIN", gtKeisoku_Disp.YScaleMin.sData, strFileName)
+		WritePrivateProfileString("KEISOKU", "CYCLE", gtKeisoku_Disp.XScaleCycle.sData, strFileName)
+		WritePrivateProfileString("KEISOKU", "POINT", gtKeisoku_Disp.XScalePoint.sData, strFileName)
+	End Sub
+
+	Public Sub PutUpUnit(ByVal strFileName As String)
+		WritePrivateProfileString("UNIT", "UNIT", CStr(UNIT_FLAG), strFileName)
+	End Sub
+
+	' 計器情報CSVの既定フォルダと名前
+	Public gstrDataDir1 As String
+	Public Const CASE_FILE_NAME_RTU As String = "RTU"
 
 	'//WIN32API ＯＫ 20030221 ■■■■■■■■■■■■■■■■■■■■■■■■■■■
-	Declare Function GetSystemMenu Lib "user32" (ByVal hWnd As Integer, ByVal bRevert As Integer) As Integer
-	Declare Function GetMenuString Lib "user32" Alias "GetMenuStringA" (ByVal hMenu As Integer, ByVal wIDItem As Integer, ByVal lpString As String, ByVal nMaxCount As Integer, ByVal wFlag As Integer) As Integer
-	Declare Function ModifyMenu Lib "user32" Alias "ModifyMenuA" (ByVal hMenu As Integer, ByVal nPosition As Integer, ByVal wFlags As Integer, ByVal wIDNewItem As Integer, ByVal lpString As String) As Integer
-	Declare Function DrawMenuBar Lib "user32" (ByVal hWnd As Integer) As Integer
-	Declare Function DeleteMenu Lib "user32" (ByVal hMenu As Integer, ByVal nPosition As Integer, ByVal wFlags As Integer) As Integer
-	Declare Function timeGetTime Lib "winmm" () As Integer
+	' modifyStateButtonCtrl's intFlag: 0 greys the controls for a device exchange, 1 gives them back.
+	Public Enum CtrlStatus As Short
+		CtrlsEnable = 0
+		CtrlsEdit = 1
+	End Enum
+	Public Enum ButtonStat As Short
+		BUTTON_DISABLE = 0
+		BUTTON_ENABLE = 1
+	End Enum
+
 	'//////////////////////////////////////////////////////////////////////
 	' 各フォームのコントロール状態遷移
 	'/////////////////////////////////////////////////////////////////////

@@ -1275,7 +1275,7 @@ Read_Logger_File_ERROR1:
         i_1024 = &H1700
 
         For j_16 = 0 To 31
-            DoEvents()
+            Application.DoEvents()
 
             Int16ToByte(i_1024, b)
 

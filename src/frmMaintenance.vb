@@ -46,7 +46,6 @@ Imports VB = Microsoft.VisualBasic
     Public WithEvents _Frame8_2 As System.Windows.Forms.GroupBox
     Public WithEvents ReceivePeakCombo As System.Windows.Forms.ComboBox
     Public WithEvents WindowTimeCheck As System.Windows.Forms.CheckBox
-    Friend WithEvents _lblTRWaitTim As System.Windows.Forms.Label
     Friend WithEvents TriggerLevelInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents ReceiveBalanceInput As System.Windows.Forms.NumericUpDown
     Friend WithEvents SaturateLevelInput As System.Windows.Forms.NumericUpDown

@@ -5,18 +5,6 @@ Namespace My.Resources
     Partial Friend Module Resources
 
         ''' <summary>
-        ''' Culture used by every getter below. While it is Nothing, ResourceManager.GetString uses
-        ''' the calling thread's CurrentUICulture at the moment of the call. The text therefore
-        ''' follows whatever UI culture is current when each property is read, not when the module
-        ''' is first touched. Assigning a culture here pins all lookups in this module to that
-        ''' culture on every thread. Because the field is Private, only code inside this module,
-        ''' including its other partial parts, can change it. The whole module sits inside the
-        ''' _MyType &lt;&gt; "Empty" condition. In a project whose _MyType is Empty, every
-        ''' My.Resources.strNNNN reference fails to compile.
-        ''' </summary>
-        Private resourceCulture As Global.System.Globalization.CultureInfo
-
-        ''' <summary>
         ''' Each property returns the text stored under the key written in its GetString call. The
         ''' key string is what the lookup uses, not the property name. Renaming the property leaves
         ''' the lookup intact, but changing the string points it at a different entry or at none.
