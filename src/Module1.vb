@@ -354,7 +354,8 @@ Module Module1
 	' 設定ファイル(DORVALIN.ini)の読み込みと書き込み
 	Private Function GetIniString(ByVal strSection As String, ByVal strKey As String, ByVal strDefault As String, ByVal strFileName As String) As String
 		Dim strBuf As String = New String(Chr(0), 255)
-		Return SetString(strBuf, strDefault, GetPrivateProfileString(strSection, strKey, strDefault, strBuf, Len(strBuf), strFileName))
+		Dim lngRet As Integer = GetPrivateProfileString(strSection, strKey, strDefault, strBuf, Len(strBuf), strFileName)
+		Return SetString(strBuf, strDefault, lngRet)
 	End Function
 
 	''' <summary>
