@@ -31,6 +31,7 @@ Partial Class MDIForm1
 	Public CommonDialog1Save As System.Windows.Forms.SaveFileDialog
 	Public WithEvents Picture1 As System.Windows.Forms.Panel
 	Public WithEvents versionInfo As System.Windows.Forms.ToolStripMenuItem
+	Public WithEvents calcSensorSpacing As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents MainMenu1 As System.Windows.Forms.MenuStrip
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
@@ -61,6 +62,7 @@ Partial Class MDIForm1
 		Me.CommonDialog1Save = New System.Windows.Forms.SaveFileDialog
 		Me.MainMenu1 = New System.Windows.Forms.MenuStrip
 		Me.versionInfo = New System.Windows.Forms.ToolStripMenuItem
+		Me.calcSensorSpacing = New System.Windows.Forms.ToolStripMenuItem
 		Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
 		Me.StatusBar1.SuspendLayout()
 		Me.Picture1.SuspendLayout()
@@ -336,7 +338,7 @@ Partial Class MDIForm1
 		'MainMenu1
 		'
 		Me.MainMenu1.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(255, Byte), Integer))
-		Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.versionInfo})
+		Me.MainMenu1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.versionInfo, Me.calcSensorSpacing})
 		Me.MainMenu1.Location = New System.Drawing.Point(0, 0)
 		Me.MainMenu1.Name = "MainMenu1"
 		Me.MainMenu1.Size = New System.Drawing.Size(1016, 24)
@@ -348,6 +350,12 @@ Partial Class MDIForm1
 		Me.versionInfo.Name = "versionInfo"
 		Me.versionInfo.Size = New System.Drawing.Size(62, 20)
 		Me.versionInfo.Text = "バージョン"
+		'
+		'calcSensorSpacing
+		'
+		Me.calcSensorSpacing.MergeAction = System.Windows.Forms.MergeAction.Remove
+		Me.calcSensorSpacing.Name = "calcSensorSpacing"
+		Me.calcSensorSpacing.Size = New System.Drawing.Size(120, 20)
 		'
 		'Timer1
 		'

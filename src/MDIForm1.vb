@@ -42,7 +42,7 @@ Friend Class MDIForm1
 	'********************************************************************************
 	'   機能：センサー間隔計算ボタン押下時処理
 	' 関数名：calcSensorSpacing_Click
-	Public Sub calcSensorSpacing_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub calcSensorSpacing_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles calcSensorSpacing.Click
 		With frmCalc
 			'単位重量計算フォームをモードレスで開く
 			.Show()

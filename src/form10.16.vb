@@ -392,7 +392,7 @@ Partial Friend Class form10
 	End Sub
 
 	'GAIN 開始値フォーカス設定
-	Private Sub SgainInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub SgainInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SgainInput.Leave
 		' Unlike the text-box handlers, no text is selected before the message is shown.
 		rinf = chkNumeric(SgainInput.Text, Len(SgainInput.Text))
 		If rinf < 0 Then	'戻り値がマイナスならば処理を抜ける
@@ -403,7 +403,7 @@ Partial Friend Class form10
 	End Sub
 
 	'GAIN 終了値フォーカス設定
-	Private Sub EgainInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub EgainInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EgainInput.Leave
 		rinf = chkNumeric(EgainInput.Text, Len(EgainInput.Text))
 		If rinf < 0 Then	'戻り値がマイナスならば処理を抜ける
 			MsgBox(My.Resources.Resources.ResourceManager.GetString("str" & BASE + 3920))
@@ -413,7 +413,7 @@ Partial Friend Class form10
 	End Sub
 
 	'受信データ保留回数フォーカス設定
-	Private Sub RepeatPRFInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub RepeatPRFInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RepeatPRFInput.Leave
 
 		rinf = chkNumeric(RepeatPRFInput.Text, Len(RepeatPRFInput.Text))
 		If rinf < 0 Then	'戻り値がマイナスならば処理を抜ける

@@ -347,7 +347,7 @@ Partial Friend Class frmMaintenance
         getData = 0
     End Function
 
-    Private Sub SaturateLevelInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub SaturateLevelInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaturateLevelInput.Leave
         ' Only a negative chkNumeric result is rejected here, and the text is checked untrimmed.
         ' checkForm trims the text and rejects any nonzero result, so a value can pass here and
         ' still fail there.
@@ -359,7 +359,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub ReceiveBalanceInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub ReceiveBalanceInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ReceiveBalanceInput.Leave
 
         rinf = chkNumeric(Me.ReceiveBalanceInput.Text, Len(Me.ReceiveBalanceInput.Text))
         If rinf < 0 Then
@@ -370,7 +370,7 @@ Partial Friend Class frmMaintenance
 
     End Sub
 
-    Private Sub TriggerLevelInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TriggerLevelInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TriggerLevelInput.Leave
         rinf = chkNumeric(Me.TriggerLevelInput.Text, Len(Me.TriggerLevelInput.Text))
         If rinf < 0 Then
 
@@ -379,7 +379,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub OpenTimeFInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OpenTimeFInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OpenTimeFInput.Leave
         rinf = chkNumeric(Me.OpenTimeFInput.Text, Len(Me.OpenTimeFInput.Text))
         If rinf < 0 Then
 
@@ -392,7 +392,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub OpenTimeRInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub OpenTimeRInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OpenTimeRInput.Leave
         rinf = chkNumeric(Me.OpenTimeRInput.Text, Len(Me.OpenTimeRInput.Text))
         If rinf < 0 Then
 
@@ -404,7 +404,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub AgcForwardInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub AgcForwardInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AgcForwardInput.Leave
         rinf = chkNumeric(Me.AgcForwardInput.Text, Len(Me.AgcForwardInput.Text))
         If rinf < 0 Then
 
@@ -416,7 +416,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub AgcReverseInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub AgcReverseInput_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AgcReverseInput.Leave
         rinf = chkNumeric(Me.AgcReverseInput.Text, Len(Me.AgcReverseInput.Text))
         If rinf < 0 Then
 
@@ -428,7 +428,7 @@ Partial Friend Class frmMaintenance
         End If
     End Sub
 
-    Private Sub txtTRWaitTim_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTRWaitTim_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTRWaitTim.Leave
         rinf = chkNumeric(Me.txtTRWaitTim.Text, Len(Me.txtTRWaitTim.Text))
         If rinf < 0 Then
 

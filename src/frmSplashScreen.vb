@@ -341,6 +341,7 @@ aaa:
             End If
 
             .versionInfo.Text = My.Resources.ResourceManager.GetString("str" & BASE + 890)
+            .calcSensorSpacing.Text = My.Resources.ResourceManager.GetString("str" & BASE + 1382)
 
             '-----------------
             Select Case LANG_FLAG

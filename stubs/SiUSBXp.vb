@@ -266,10 +266,10 @@ Friend Module FlowMeter
 			SiteName(i) = Space(10)
 		Next
 		SetWord(Hold, &H3A4, &HFFFF) : SetWord(Hold, &H3A8, &HFFFF) ' both command words idle
-		Dim file As String = Environment.GetEnvironmentVariable("DORVALIN_DEVICE_IMAGE")
-		If String.IsNullOrEmpty(file) Then file = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "device.txt")
-		If Not IO.File.Exists(file) Then Return
-		For Each line As String In IO.File.ReadAllLines(file)
+		Dim image As String = Environment.GetEnvironmentVariable("DORVALIN_DEVICE_IMAGE")
+		If String.IsNullOrEmpty(image) Then image = Path.Combine(Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location), "device.txt")
+		If Not File.Exists(image) Then Return
+		For Each line As String In File.ReadAllLines(image)
 			Dim p() As String = line.Split("#"c)(0).Trim().Split(New Char() {" "c, ControlChars.Tab}, 3, StringSplitOptions.RemoveEmptyEntries)
 			If p.Length < 3 Then Continue For
 			Select Case p(0).ToUpper()
