@@ -2,20 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Module ModUSBProc
-	Private Declare Function SI_GetNumDevices Lib "SiUSBXp" (ByRef NumDevices As Integer) As Short
-	Private Declare Function SI_GetProductString Lib "SiUSBXp" (ByVal dwDeviceNum As Integer, ByRef lpvDeviceString As Byte, ByVal dwFlags As Integer) As Short
-	Private Declare Function SI_Open Lib "SiUSBXp" (ByVal dwDevice As Integer, ByRef cyHandle As Integer) As Short
-	Private Declare Function SI_SetBaudRate Lib "SiUSBXp" (ByVal Handle As Integer, ByVal dwBaudRate As Integer) As Short
-	Private Declare Function SI_CheckRXQueue Lib "SiUSBXp" (ByVal cyHandle As Integer, ByRef lpdwNumBytesInQueue As Integer, ByRef lpdwQueueStatus As Integer) As Short
-	Private Declare Function SI_Write Lib "SiUSBXp" (ByVal cyHandle As Integer, ByRef lpBuffer As Byte, ByVal dwBytesToWrite As Integer, ByRef lpdwBytesWritten As Integer, ByVal lpOverlapped As Integer) As Short
-	Private Declare Function SI_Read Lib "SiUSBXp" (ByVal cyHandle As Integer, ByRef lpBuffer As Byte, ByVal dwBytesToRead As Integer, ByRef lpdwBytesReturned As Integer, ByVal lpOverlapped As Integer) As Short
-	Private Declare Function SI_Close Lib "SiUSBXp" (ByVal Handle As Integer) As Short
-	Private Declare Function SI_SetLineControl Lib "SiUSBXp" (ByVal Handle As Integer, ByVal Seter As Short) As Short
-	Private Declare Function SI_SetFlowControl Lib "SiUSBXp" (ByVal Handle As Integer, ByVal bCTS As Byte, ByVal bRST As Byte, ByVal bDTR As Byte, ByVal bDSR As Byte, ByVal bDCD As Byte, ByVal XonXoff As Byte) As Short
-	Private Declare Function SI_SetTimeouts Lib "SiUSBXp" (ByVal dwReadTimeout As Integer, ByVal dwWriteTimeout As Integer) As Short
-	Private Declare Function SI_GetTimeouts Lib "SiUSBXp" (ByRef lpdwReadTimeout As Integer, ByRef lpdwWriteTimeout As Integer) As Short
-	Private Declare Function SI_FlushBuffers Lib "SiUSBXp" (ByVal Handle As Integer, ByRef Trans As Byte, ByRef Receive As Byte) As Short
-	Private Declare Function SI_SetBreak Lib "SiUSBXp" (ByVal Handle As Integer, ByRef Trans As Integer) As Short
 	
 	Private DeviceNum, hDevice As Integer
 	Private SI_STATUS As Short

@@ -138,7 +138,7 @@ Friend Module FlowMeter
 				ReDim r(4)
 				Return Failed(q, r, 1)
 		End Select
-		r(0) = q(0)
+		r(0) = q(0) : r(1) = q(1)
 		AddCrc(r)
 		Return r
 	End Function
