@@ -76,7 +76,9 @@ Friend Class frmLogger
     ''' </summary>
     Private Sub frmLogger_Deactivate(sender As Object, e As EventArgs) Handles MyBase.Deactivate
         MDIForm1.CmdLogger.BackColor = bf_btn_color
-        Me.Close()
+        ' Under Mono an MDI child that closes inside another's activation, or again while closing, breaks the MDI client:
+        ' close once that activation is over, and not when the form is already closing (hidden).
+        If Me.Visible Then Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub frmLogger_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -157,7 +157,7 @@ Partial Friend Class frmSiteSetting
     ''' This runs on every close, whatever closed the form. The shared settings therefore always
     ''' take the screen's last values, and there is no path that closes without storing.
     ''' </summary>
-    Private Sub frmSiteSetting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmSiteSetting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Taihi_Site()
     End Sub
     ''' <summary>

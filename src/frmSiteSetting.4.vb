@@ -175,7 +175,9 @@ Inherits System.Windows.Forms.Form
         MDIForm1.CmdSiteSetUp.BackColor = bf_btn_color
 	    Call Taihi_Site()
 
-        Me.Close()
+        ' Under Mono an MDI child that closes inside another's activation, or again while closing, breaks the MDI client:
+        ' close once that activation is over, and not when the form is already closing (hidden).
+        If Me.Visible Then Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 
 	End Sub
 	

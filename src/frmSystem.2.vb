@@ -163,7 +163,9 @@ Partial Friend Class frmSystem
         MDIForm1.CmdSystemSet.BackColor = bf_btn_color
         ' The form closes as soon as it loses activation, so its checkbox choices are not kept
         ' between visits.
-        Me.Close()
+        ' Under Mono an MDI child that closes inside another's activation, or again while closing, breaks the MDI client:
+        ' close once that activation is over, and not when the form is already closing (hidden).
+        If Me.Visible Then Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 	End Sub
 
 End Class
