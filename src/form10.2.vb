@@ -377,9 +377,10 @@ errhandle:
         '----- 個別ファイルの読み込み
         DelimPosition = InStr(EOFDelimPosition + 1, sLineInput, ",")
 
-        ' Each of the 14 fields must be followed by a comma, so the line needs a separator after
-        ' field 14.
+        ' Each of the 14 values follows its label (as SetRawData writes them) and must be followed
+        ' by a comma, so the line needs a separator after value 14.
         For iCount1 = 1 To 14
+            DelimPosition = InStr(DelimPosition + 1, sLineInput, ",")
             MyFriend = InStr(DelimPosition + 1, sLineInput, ",")
             If MyFriend > 0 Then
                 sReadDataStr = Mid(sLineInput, DelimPosition + 1, MyFriend - DelimPosition - 1)

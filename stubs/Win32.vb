@@ -105,7 +105,7 @@ Public Module Win32
 
 	' Fills a SYSTEMTIME (wYear ... wMilliseconds fields) from the clock.
 	Private Sub FillSystemTime(Of T As Structure)(ByRef st As T, ByVal d As Date)
-		Dim boxed As Object = st
+		Dim boxed As ValueType = st ' not Object: VB would copy a boxed structure held in an Object at each use
 		Dim values() As Integer = {d.Year, d.Month, CInt(d.DayOfWeek), d.Day, d.Hour, d.Minute, d.Second, d.Millisecond}
 		Dim names() As String = {"wYear", "wMonth", "wDayOfWeek", "wDay", "wHour", "wMinute", "wSecond", "wMilliseconds"}
 		For i As Integer = 0 To names.Length - 1
