@@ -164,9 +164,11 @@ Public Class FlowVelocityTests
 						f.GainCtlManualOption.Checked = True
 						f.RepeatPRFCheck.CheckState = CheckState.Checked
 						For Each box As NumericUpDown In {f.SgainInput, f.EgainInput, f.RepeatPRFInput}
-							box.Focus()
-							box.Text = "1x"
-							Dim d = Dialogs.Run(Sub() f.GainCtlAutoOption.Focus())
+							Dim d = Dialogs.Run(Sub()
+													box.Focus()
+													box.Controls.OfType(Of TextBox)().Single().Text = "1x" ' typed into the box
+													f.GainCheck.Focus()
+												End Sub)
 							Assert.Equal({Text(3920)}, d.Messages)
 						Next
 					End Sub)
