@@ -682,9 +682,9 @@ Read_All_Logger_Mem_ERROR:
 
         Dim i As Integer
 
-        ' Bytes 3 to 31 are copied. Zero bytes are skipped rather than treated as the end of the
+        ' Bytes 3 to 32 are copied. Zero bytes are skipped rather than treated as the end of the
         ' name.
-        For i = 3 To 31
+        For i = 3 To 32
             If Not Chr(activeDataRecv(i)) = Chr(0) Then
                 StrOne = StrOne & Chr(activeDataRecv(i))
             End If
@@ -1690,7 +1690,9 @@ Read_Logger_File_ERROR:
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
-        ' Disposing the progress form ends the ShowDialog call in ReadParameter_Click.
+        ' Closing the progress form ends the ShowDialog call in ReadParameter_Click. Under Mono a modal form
+        ' disposed without Close leaves the forms it disabled disabled, so it is closed first.
+        mfrmProgress.Close()
         mfrmProgress.Dispose() 'フォームを閉じる
 
         If e.Cancelled Then 'キャンセル終了
