@@ -1726,6 +1726,9 @@ Read_Logger_File_ERROR:
         Dim worker As System.ComponentModel.BackgroundWorker
         worker = CType(sender, System.ComponentModel.BackgroundWorker)
 
+        ' Default form instances are per thread: this thread's MDIForm1 (status bar, buttons) is made the one the user
+        ' sees, instead of a new hidden one of its own.
+        My.Forms.m_MDIForm1 = CType(Me.MdiParent, MDIForm1)
 
         Dim Loopstr As Long
 
