@@ -25,6 +25,8 @@ Friend Class frmAIDI
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		
+		' Under Mono only a modal form's FormClosed enables again the forms its ShowDialog disabled: close before disposing.
+		Me.Close()
 		Me.Dispose()
 		
 	End Sub

@@ -192,9 +192,6 @@ Partial Friend Class frmSystem
 	End Sub
 	
 	
-	''' <summary>
-	''' There is no Handles clause, so this runs only if it is wired to the Leave event elsewhere.
-	''' </summary>
 	Private Sub txtOffLight_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOffLight.Leave
 		' rinf is a shared field, so every Leave handler overwrites the last result.
 		rinf = chkNumeric(txtOffLight.Text, Len(txtOffLight.Text))
