@@ -35,6 +35,8 @@ Friend Class frmAIDI
 		
 		If Status = -1 Then
 			Me.Hide()
+			' Under Mono only a modal form's FormClosed enables again the forms its ShowDialog disabled.
+			Me.Close()
 		End If
 		
 	End Sub

@@ -109,6 +109,7 @@ Public Class SystemTests
 				   Assert.Equal(55.0, CDbl(f.txtConfTemp1.Text))
 				   Assert.Equal(0, f.cmbMode.SelectedIndex)
 				   Assert.Equal(0, Word(&H148))
+				   Assert.Equal(New Byte() {&H40, &H10, &HBE, &H76, &HC8, &HB4, &H39, &H58}, Hold(&H14C, 4))
 				   Dim b() As Byte = BitConverter.GetBytes(55.0)
 				   Array.Reverse(b)
 				   Assert.Equal(b, Hold(&H158, 4))
@@ -117,12 +118,17 @@ Public Class SystemTests
 	End Sub
 
 	<Fact>
-	Public Sub SaveToMemoryEndsWithItsMessage()
+	Public Sub SaveToMemoryEndsWithItsMessageOrItsFailure()
 		OnScreen(Sub(f)
 				   Dim d = Dialogs.Run(Sub() f.CmdSystemSave.PerformClick())
 				   Assert.Empty(d.Messages)
 				   Assert.EndsWith(Str(4040) & " ", f.StatusBar2.Items(0).Text)
 				   Assert.Equal(0, Word(&H3A0))
+				   ' A meter that never reports the save word idle: the code's message after its retries.
+				   SetWord(&H3A0, 2)
+				   d = Dialogs.Run(Sub() f.CmdSystemSave.PerformClick(), DialogResult.OK)
+				   SetWord(&H3A0, 0)
+				   Assert.Equal({Str(3960)}, d.Messages)
 			 End Sub)
 	End Sub
 
@@ -199,17 +205,34 @@ Public Class SystemTests
 											   texts.Add(ai.lbStatus.Text)
 											   ai.cmdGo.PerformClick() ' training: 4 -> 6, then 7
 											   texts.Add(ai.lbStatus.Text)
-											   Assert.True(ai.cmdCancel.Visible)
+											   texts.Add(ai.cmdCancel.Visible)
 											   ai.cmdCancel.PerformClick()
+											   If Not ai.IsDisposed Then ai.Close()
 										   End Sub))
 					   Assert.Empty(d.Messages)
 					   Assert.EndsWith(Str(c.Half), texts(0))
-					   Assert.Equal(Str(c.Done), texts(1))
+					   Assert.Equal({Str(c.Done), "True"}, {texts(1), texts(2)})
 					   Assert.Equal(7, Word(c.Reg))
 					   Assert.True(App.MDIForm1.Enabled) ' the dialog gave the program back
 					   SetWord(c.Reg, 0)
 				   Next
 			 End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub CalibrationRefusesABusyInputAndGivesTheProgramBack()
+		OnScreen(Sub(f)
+				   f.SSTab1.SelectedIndex = 1
+				   f.chkSystemONOFF2.CheckState = CheckState.Checked
+				   SetWord(&H352, 5) ' neither idle (0) nor done (7)
+				   Dim refused As Dialogs = Nothing
+				   Dialogs.Run(Sub() f.CmdCH14mA20.PerformClick(), New Action(Of Form)(
+							   Sub(a) refused = Dialogs.Run(Sub() CType(a, frmAIDI).cmdGo.PerformClick(), DialogResult.OK)))
+				   Assert.Equal({"4" & Str(7004) & " 【ｽﾃｰﾀｽ】> 5"}, refused.Messages)
+				   Assert.Equal(5, Word(&H352))
+				   Assert.True(App.MDIForm1.Enabled)
+				   SetWord(&H352, 0)
+			   End Sub)
 	End Sub
 
 	<Fact>
