@@ -25,6 +25,8 @@ Friend Class frmAIDI
 	
 	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
 		
+		' Under Mono only a modal form's FormClosed enables again the forms its ShowDialog disabled: close before disposing.
+		Me.Close()
 		Me.Dispose()
 		
 	End Sub
@@ -33,6 +35,8 @@ Friend Class frmAIDI
 		
 		If Status = -1 Then
 			Me.Hide()
+			' Under Mono only a modal form's FormClosed enables again the forms its ShowDialog disabled.
+			Me.Close()
 		End If
 		
 	End Sub
