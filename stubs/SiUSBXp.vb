@@ -4,7 +4,7 @@
 ' site and record numbers and the repeat count n are decimal:
 '   H addr bytes [*n]   holding space (functions 03, 06, 10h): the bytes from byte address addr on, written n times in a row
 '   I addr bytes [*n]   input space (function 04), the same way
-'   S site name         name of site 1-32 (up to 10 characters; sites without one read as 10 spaces)
+'   S site name         name of site 1-32 (up to 10 characters; a site without one is an empty slot)
 '   R record name       name of logger record 1, 2, ... (up to 30 characters)
 '   D record bytes [*n] data of that record, appended in file order; the logger download hands over exactly these bytes
 Imports System.IO
@@ -194,7 +194,7 @@ Friend Module FlowMeter
 				SitePending = 0
 				If v = 0 Then
 					SetWord(Hold, a, &HFFFF)
-				ElseIf v >= 1 And v <= 32 Then
+				ElseIf v >= 1 And v <= 32 AndAlso SiteName(v).Trim() <> "" Then ' an empty slot never gets ready: the word keeps its number
 					System.Text.Encoding.ASCII.GetBytes(SiteName(v)).CopyTo(Hold, &H310)
 					SetWord(Hold, a, &HFFFD)
 				ElseIf v = &H8011 Or v = &H8021 Or v = &H8030 Or v = &H8031 Then
