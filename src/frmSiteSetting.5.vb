@@ -464,9 +464,10 @@ Partial Friend Class frmSiteSetting
         Option14.Location = New System.Drawing.Point(40, 264)
         DataGridView1.Rows.Add()
         Option15.Location = New System.Drawing.Point(40, 280)
-        ' Option16 and Option32 are placed without a matching Rows.Add call after them. The
-        ' selection code still expects row 15 to exist in each grid.
+        ' Row 15 of each grid is added after Option16 and Option32 (the grids keep no new-row line
+        ' at the end, whose cells do not hold a value under Mono).
         Option16.Location = New System.Drawing.Point(40, 296)
+        DataGridView1.Rows.Add()
 
         '    １桁目のセルの幅を設定
         dg.Columns(0).Width = 120
@@ -518,6 +519,7 @@ Partial Friend Class frmSiteSetting
         DataGridView2.Rows.Add()
         Option31.Location = New System.Drawing.Point(325, 280)
         Option32.Location = New System.Drawing.Point(325, 296)
+        DataGridView2.Rows.Add()
 
         '１桁目のセルの幅を設定
         ''Set width of cell of 1 column
