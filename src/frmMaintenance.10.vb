@@ -477,9 +477,9 @@ Partial Friend Class frmMaintenance
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' RunWorkerCompleted is raised on the UI thread. Disposing the modal frmProgress here ends
-        ' its ShowDialog call in CmdReadGo_Click.
-        frmProgress.Dispose()
+        ' RunWorkerCompleted is raised on the UI thread. Closing the modal frmProgress here ends
+        ' its ShowDialog call in CmdReadGo_Click (under Mono a Dispose leaves the other forms disabled).
+        frmProgress.Close()
     End Sub
 
     Private Sub txtIOutCheck_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIOutCheck.Leave
