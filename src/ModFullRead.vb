@@ -15,6 +15,18 @@ Module ModFullRead
 	Public Other_Off As Boolean
 
 	''' <summary>
+	''' Read_Start runs on frmMaintenance's BackgroundWorker thread, where VB's default form instances
+	''' are that thread's own new, unseen forms. These name the forms the user sees instead; the
+	''' Maintenance screen sets them before it starts the worker.
+	''' </summary>
+	Friend frmMaintenance As Global.DORVALIN.frmMaintenance, frmSiteSetting As Global.DORVALIN.frmSiteSetting, form10 As Global.DORVALIN.form10
+
+	''' <summary>Shows text in the user's Maintenance status bar, on the thread that owns it.</summary>
+	Private Sub ShowStatus(ByVal text As String)
+		frmMaintenance.BeginInvoke(New System.Windows.Forms.MethodInvoker(Sub() frmMaintenance.StatusBar2.Items(0).Text = text))
+	End Sub
+
+	''' <summary>
 	''' Reads every settings group in a fixed order. Only if all of them succeed does it write the
 	''' report to strFileName. Each reader opens the device itself. The first reader that returns
 	''' False causes the device to be closed and the function to end with False, so a failed read
@@ -115,7 +127,7 @@ Module ModFullRead
 		' Reached only after every reader succeeded and the file was written. In "str" & BASE +
 		' 4026, & binds more loosely than +, so the key is "str" & (BASE + 4026); with BASE = 0 it
 		' is "str4026". Every resource key in this module is built the same way.
-		frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 4026)
+		ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 4026))
 
 	End Function
 
@@ -958,7 +970,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Lang = False
 			Exit Function
 		Else
@@ -992,7 +1004,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Hyoji = False
 			Exit Function
 		Else
@@ -1098,7 +1110,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Site = False
 			Exit Function
 		Else
@@ -1487,7 +1499,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Logger = False
 			Exit Function
 		Else
@@ -1511,7 +1523,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Renge = False
 			Exit Function
 		Else
@@ -1652,7 +1664,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_System = False
 			Exit Function
 		Else
@@ -1850,7 +1862,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Mente = False
 			Exit Function
 		Else
@@ -2029,7 +2041,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Print = False
 			Exit Function
 		Else
@@ -2061,7 +2073,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Thicness = False
 			Exit Function
 		Else
@@ -2164,7 +2176,7 @@ Module ModFullRead
 		If sts_ = False Then
 			MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical)
 			Cursor.Current = System.Windows.Forms.Cursors.Default
-			frmMaintenance.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+			ShowStatus(Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 3950))
 			Read_Flow = False
 			Exit Function
 		Else

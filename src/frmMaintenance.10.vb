@@ -455,6 +455,7 @@ Partial Friend Class frmMaintenance
     Private Sub CmdReadGo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdReadGo.Click
 
         If Not BackgroundWorker1.IsBusy Then
+            ModFullRead.frmMaintenance = Me : ModFullRead.frmSiteSetting = frmSiteSetting : ModFullRead.form10 = form10
             BackgroundWorker1.RunWorkerAsync()
             ' ShowDialog blocks until RunWorkerCompleted disposes frmProgress, so mblnAllRead
             ' below holds this run's result. If the worker is already busy, no new run starts and
@@ -471,8 +472,8 @@ Partial Friend Class frmMaintenance
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' This runs on a worker thread. The result reaches the UI only through mblnAllRead, which
-        ' is read after the progress dialog closes.
+        ' This runs on a worker thread. The result reaches the UI through mblnAllRead, which is
+        ' read after the progress dialog closes; Read_Start's status goes to this form's status bar.
         mblnAllRead = Read_Start(mstrAllConfFileName)
     End Sub
 

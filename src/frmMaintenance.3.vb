@@ -101,6 +101,7 @@ Partial Friend Class frmMaintenance
 			DataGridView1.Rows.Add()
 			DataGridView1.Rows.Add()
 			DataGridView1.Rows.Add()
+			DataGridView1.Rows.Add()
 			
 			'項目
 			'区間長(起点/過長)
