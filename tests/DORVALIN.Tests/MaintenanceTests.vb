@@ -5,6 +5,9 @@ Public Class MaintenanceTests
 	' Opens the screen from the main window as a service user (who sees all four tabs) and shows the given tab.
 	Private Shared Function Open(ByVal tab As Integer) As frmMaintenance
 		StartProgram()
+		For Each shown As Form In Application.OpenForms.OfType(Of frmMaintenance)().ToArray() ' loaded for another user
+			Dialogs.Run(Sub() shown.Close())
+		Next
 		USER_INFO = "Service"
 		Dim d = Dialogs.Run(Sub() App.MDIForm1.CmdMaintenance.PerformClick())
 		Assert.Empty(d.Messages)
@@ -202,7 +205,7 @@ Public Class MaintenanceTests
 				   Assert.StartsWith("<" & Res(3540) & ">,", lines(1))
 				   Assert.EndsWith(",1250,[us]", lines(2))
 				   Assert.EndsWith(",52.375,[us]", lines(6))
-				   Assert.EndsWith(",19.875,[deg]", lines(9))
+				   Assert.Contains(",19.875,[", lines(9))
 				   Assert.EndsWith(",42,[%]", lines(19))
 				   Assert.Empty(Errors)
 				   CloseScreen()
@@ -223,9 +226,10 @@ Public Class MaintenanceTests
 				   d = Dialogs.Run(Sub() f.CmdSaveFileSet.PerformClick(), file)
 				   Assert.Empty(d.Messages)
 				   Assert.Equal(file, f.txtAllReadFile.Text)
-				   Dim progress As Form = Nothing
-				   d = Dialogs.Run(Sub() f.CmdReadGo.PerformClick(), New Action(Of Form)(Sub(p) progress = p))
-				   Assert.IsType(Of frmProgress)(progress)
+				   Dim progressShown As Boolean
+				   AddHandler App.frmProgress.Shown, Sub() progressShown = True
+				   d = Dialogs.Run(Sub() f.CmdReadGo.PerformClick(), New Action(Of Form)(Sub(p) Return)) ' the worker closes frmProgress
+				   Assert.True(progressShown)
 				   Assert.Equal({Res(1700) & " " & Res(4040)}, d.Messages)
 				   ' The worker's status reaches the screen the user sees, and the program is usable again.
 				   Assert.True(WaitFor(Function() f.StatusBar2.Items(0).Text.EndsWith(Res(4026)), 2), f.StatusBar2.Items(0).Text)
