@@ -455,6 +455,7 @@ Partial Friend Class frmMaintenance
     Private Sub CmdReadGo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdReadGo.Click
 
         If Not BackgroundWorker1.IsBusy Then
+            ModFullRead.frmMaintenance = Me : ModFullRead.frmSiteSetting = frmSiteSetting : ModFullRead.form10 = form10
             BackgroundWorker1.RunWorkerAsync()
             ' ShowDialog blocks until RunWorkerCompleted disposes frmProgress, so mblnAllRead
             ' below holds this run's result. If the worker is already busy, no new run starts and
@@ -471,15 +472,15 @@ Partial Friend Class frmMaintenance
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' This runs on a worker thread. The result reaches the UI only through mblnAllRead, which
-        ' is read after the progress dialog closes.
+        ' This runs on a worker thread. The result reaches the UI through mblnAllRead, which is
+        ' read after the progress dialog closes; Read_Start's status goes to this form's status bar.
         mblnAllRead = Read_Start(mstrAllConfFileName)
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' RunWorkerCompleted is raised on the UI thread. Disposing the modal frmProgress here ends
-        ' its ShowDialog call in CmdReadGo_Click.
-        frmProgress.Dispose()
+        ' RunWorkerCompleted is raised on the UI thread. Closing the modal frmProgress here ends
+        ' its ShowDialog call in CmdReadGo_Click (under Mono a Dispose leaves the other forms disabled).
+        frmProgress.Close()
     End Sub
 
     Private Sub txtIOutCheck_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtIOutCheck.Leave
