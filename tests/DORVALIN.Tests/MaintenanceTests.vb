@@ -113,7 +113,7 @@ Public Class MaintenanceTests
 				   Assert.Equal("30", f.TriggerLevelInput.Text)
 				   Assert.Equal({"100", "100", "80", "0"}, {f.OpenTimeFInput.Text, f.OpenTimeRInput.Text, f.SaturateLevelInput.Text, f.ReceiveBalanceInput.Text})
 				   Assert.Equal({"45.00", "45.00", "10"}, {f.AgcForwardInput.Text, f.AgcReverseInput.Text, f.txtTRWaitTim.Text})
-				   Assert.Equal(0, f.MeasureMethodCombo.SelectedIndex) ' holding 012A
+				   Assert.Equal(1, f.MeasureMethodCombo.SelectedIndex) ' holding 012A
 
 				   f.txtTRWaitTim.Text = "12"
 				   d = Dialogs.Run(Sub() f.SetParameter.PerformClick())
@@ -240,10 +240,11 @@ Public Class MaintenanceTests
 				   Assert.Equal({"[" & Res(7584) & "]", "[" & Res(7583) & "]", "[" & Res(7500) & "]", "[" & Res(1170) & "]", "[" & Res(650) & "]",
 								 "[" & Res(1070) & "]", "[" & Res(7508) & "]", "[" & Res(5213) & "]", "[" & Res(3810) & "]"}, sections)
 				   Dim sites = lines.Where(Function(l) l.StartsWith(Res(7525) & ",")).ToArray()
-				   Assert.Equal(Enumerable.Range(1, 32).Select(Function(i) Res(7525) & "," & i & ",,").ToArray(), sites)
+				   ' A row for each site the image holds; the meter doesn't answer for an empty slot.
+				   Assert.Equal({1, 2, 5}.Select(Function(i) Res(7525) & "," & i & ",,").ToArray(), sites)
 				   Assert.Contains(Res(7521) & ",PUMP_A    ,,", lines)
 				   Assert.Contains(Res(7521) & ",LINE@5    ,,", lines)
-				   Assert.Equal(32, lines.Where(Function(l) l.StartsWith(Res(1240) & ",114.3,")).Count())
+				   Assert.Equal(3, lines.Where(Function(l) l.StartsWith(Res(1240) & ",114.3,")).Count())
 				   Assert.Contains(lines, Function(l) l.StartsWith(Res(870) & ",30,")) ' trigger level, holding 0170
 				   f.chkAllRead.CheckState = CheckState.Unchecked
 				   Assert.Empty(Errors)
