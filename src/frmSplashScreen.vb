@@ -14,7 +14,7 @@ Friend Class frmSplashScreen
 
     End Sub
     Private Sub closeAbout(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        Dispose()
+        Close()
     End Sub
 
     ''' <summary>
