@@ -161,7 +161,7 @@ Public Module Win32
 			Return 0
 		End Try
 		Dim h As Integer = NewHandle(p)
-		Dim boxed As Object = lpProcessInformation
+		Dim boxed As ValueType = lpProcessInformation
 		Dim flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
 		GetType(TInfo).GetField("hProcess", flags).SetValue(boxed, h)
 		GetType(TInfo).GetField("hThread", flags).SetValue(boxed, h)

@@ -120,4 +120,42 @@ Public Class MainWindowTests
 			   End Sub)
 	End Sub
 
+	' With USER=Service in DORVALIN.ini, starts the program as UI.StartProgram does and answers frmMssg (click is the
+	' button's name) and then the dialogs it opens; returns when the splash has closed.
+	Private Shared Function StartInServiceMode(ByVal click As String, ByVal ParamArray answers() As Object) As Dialogs
+		If App.MDIForm1.Visible Then App.MDIForm1.Close()
+		WritePrivateProfileString("SYSTEM", "USER", "Service", IniFile)
+		Splash_Flag = 0
+		' Mono's file dialog otherwise opens on the folder it last saw (shared by all runs), warning first when it is gone.
+		App.frmMssg.OpenFileDialog1.InitialDirectory = Path.GetTempPath()
+		Dim mssg As New Action(Of Form)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls(click), Button).PerformClick)))
+		Return Dialogs.Run(Sub()
+							   Dim s As frmSplashScreen = App.frmSplashScreen
+							   s.Show()
+							   Assert.True(WaitFor(Function() s.IsDisposed), "the splash did not close")
+						   End Sub, New Object() {mssg}.Concat(answers).ToArray())
+	End Function
+
+	<Fact>
+	Public Sub ServiceModeDownloadRunsTheLoaderOnTheFile()
+		Dim saved() As Byte = File.ReadAllBytes(IniFile)
+		Dim good As String = Path.Combine(Path.GetTempPath(), "firmware.abs")
+		' Reading /proc/self/mem from its start fails: a file the loader can't read.
+		Dim bad As String = "/proc/self/mem"
+		File.WriteAllBytes(good, {1, 2, 3})
+		Try
+			UI.Run(Sub()
+					   Dim d = StartInServiceMode("cmdDown", good, DialogResult.OK)
+					   Assert.Equal({"The download finished successfully."}, d.Messages.ToArray())
+					   Assert.False(App.MDIForm1.Visible)
+					   d = StartInServiceMode("cmdDown", bad, DialogResult.OK)
+					   Assert.Equal({"A write error occurred during the download."}, d.Messages.ToArray())
+				   End Sub)
+		Finally
+			File.WriteAllBytes(IniFile, saved)
+			USER_INFO = Ini("SYSTEM", "USER")
+			File.Delete(good)
+		End Try
+	End Sub
+
 End Class
