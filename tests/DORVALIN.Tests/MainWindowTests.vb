@@ -46,6 +46,7 @@ Public Class MainWindowTests
 		Try
 			UI.Run(Sub()
 					   StartProgram()
+					   Errors.Clear()
 					   Dim d = Dialogs.Run(Sub() App.MDIForm1.CmdEnd.PerformClick(), DialogResult.Cancel)
 					   Assert.Equal({"Exit the program?"}, d.Messages.ToArray())
 					   Assert.True(App.MDIForm1.Visible)
@@ -63,6 +64,7 @@ Public Class MainWindowTests
 					   gtKeisoku_Disp.YScaleMax.sData = ""
 					   StartProgram()
 					   Assert.Equal("250", gtKeisoku_Disp.YScaleMax.sData)
+					   Assert.Empty(Errors)
 				   End Sub)
 		Finally
 			File.WriteAllBytes(IniFile, saved)
@@ -142,19 +144,51 @@ Public Class MainWindowTests
 		Dim good As String = Path.Combine(Path.GetTempPath(), "firmware.abs")
 		' Reading /proc/self/mem from its start fails: a file the loader can't read.
 		Dim bad As String = "/proc/self/mem"
+		Dim loader As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "maint.exe")
 		File.WriteAllBytes(good, {1, 2, 3})
 		Try
 			UI.Run(Sub()
+					   Errors.Clear()
 					   Dim d = StartInServiceMode("cmdDown", good, DialogResult.OK)
 					   Assert.Equal({"The download finished successfully."}, d.Messages.ToArray())
 					   Assert.False(App.MDIForm1.Visible)
 					   d = StartInServiceMode("cmdDown", bad, DialogResult.OK)
 					   Assert.Equal({"A write error occurred during the download."}, d.Messages.ToArray())
+					   File.Move(loader, loader & ".away")
+					   Try
+						   d = StartInServiceMode("cmdDown", good, DialogResult.OK)
+					   Finally
+						   File.Move(loader & ".away", loader)
+					   End Try
+					   Assert.Equal({"The download failed."}, d.Messages.ToArray())
+					   Assert.Empty(Errors)
 				   End Sub)
 		Finally
 			File.WriteAllBytes(IniFile, saved)
 			USER_INFO = Ini("SYSTEM", "USER")
 			File.Delete(good)
+		End Try
+	End Sub
+
+	<Fact>
+	Public Sub ServiceModeLoaderCarriesOnWithTheStartAndCancelEndsIt()
+		Dim saved() As Byte = File.ReadAllBytes(IniFile)
+		Try
+			UI.Run(Sub()
+					   ' The device's language (1) is read only after frmMssg.
+					   LANG_FLAG = -1
+					   Dim d = StartInServiceMode("cmdDown", CStr(Nothing))
+					   Assert.Empty(d.Messages)
+					   Assert.False(App.MDIForm1.Visible)
+					   Assert.Equal(-1, LANG_FLAG)
+					   d = StartInServiceMode("cmdLoader")
+					   Assert.Empty(d.Messages)
+					   Assert.True(App.MDIForm1.Visible)
+					   Assert.Equal(1, LANG_FLAG)
+				   End Sub)
+		Finally
+			File.WriteAllBytes(IniFile, saved)
+			USER_INFO = Ini("SYSTEM", "USER")
 		End Try
 	End Sub
 
