@@ -20,6 +20,8 @@ Public Module UI
 	''' <summary>Runs action on the UI thread and waits for it; an exception (a failed Assert too) comes back here.</summary>
 	Public Sub Run(ByVal action As Action)
 		If host Is Nothing Then
+			' Mono's file dialog reopens the last folder it saved; one gone since shows a message box before the dialog.
+			System.IO.File.Delete(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono", "mwf_config"))
 			Dim ready As New ManualResetEvent(False)
 			Dim t As New Thread(Sub()
 									AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
