@@ -9,6 +9,7 @@ Public Class MeasureTests
 
 	Private Shared Function OpenMeasure() As Form9
 		StartProgram()
+		If App.Form9.Visible Then App.Form9.Close() ' left open elsewhere: open it afresh
 		Errors.Clear()
 		Dim d = Dialogs.Run(Sub() App.MDIForm1.CmdMeasure.PerformClick())
 		Assert.Empty(d.Messages)
