@@ -24,6 +24,9 @@ Public Class SettingsTests
 			Assert.Equal(1, UNIT_FLAG)
 		Finally
 			System.IO.File.Delete(file)
+			Dim shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DORVALIN.ini")
+			SetUpData(shipped, 0)
+			SetUpUnit(shipped)
 		End Try
 	End Sub
 

@@ -5,6 +5,10 @@ Public Class StartTests
 	Public Sub SplashTakesLanguageAndUnitsFromTheDevice()
 		UI.Run(Sub()
 				   StartProgram()
+				   ' The splash's device exchange once more, as at a start, so what other tests set doesn't count.
+				   LANG_FLAG = -1 : UNIT_FLAG = -1 : Splash_Flag = 0
+				   App.frmSplashScreen.Show()
+				   Assert.True(WaitFor(Function() App.frmSplashScreen.IsDisposed OrElse Not App.frmSplashScreen.Visible))
 				   ' The example image holds language 1 (English) at 0x0350 and unit system 0 (metric) at 0x0126.
 				   Assert.Equal(1, LANG_FLAG)
 				   Assert.Equal(0, UNIT_FLAG)
