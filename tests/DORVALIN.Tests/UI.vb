@@ -20,8 +20,10 @@ Public Module UI
 	''' <summary>Runs action on the UI thread and waits for it; an exception (a failed Assert too) comes back here.</summary>
 	Public Sub Run(ByVal action As Action)
 		If host Is Nothing Then
-			' Mono's file dialog reopens the last folder it saved; one gone since shows a message box before the dialog.
+			' Mono's file dialog opens in the last folder it saved, else on the desktop folder; a missing one shows a
+			' message box before the dialog. Start from an existing desktop folder.
 			System.IO.File.Delete(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".mono", "mwf_config"))
+			System.IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
 			Dim ready As New ManualResetEvent(False)
 			Dim t As New Thread(Sub()
 									AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
