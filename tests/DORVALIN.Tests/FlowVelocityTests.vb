@@ -3,10 +3,6 @@ Imports System.IO
 
 Public Class FlowVelocityTests
 
-	Private Shared Function Text(ByVal n As Integer) As String
-		Return Global.DORVALIN.My.Resources.ResourceManager.GetString("str" & (BASE + n))
-	End Function
-
 	' Opens the screen from the main window as a service user (who gets all three tabs) on the given tab, and runs body.
 	Private Shared Sub OnScreen(ByVal tab As Integer, ByVal body As Action(Of Global.DORVALIN.form10))
 		UI.Run(Sub()
@@ -26,13 +22,6 @@ Public Class FlowVelocityTests
 				   End Try
 			   End Sub)
 	End Sub
-
-	Private Shared Function Holding(ByVal address As Integer) As Integer
-		Dim r() As Byte = Nothing
-		Assert.True(Device_Open())
-		Assert.True(Read_One(r, CByte(address >> 8), CByte(address And 255), 0, 1, 2))
-		Return ByteToInt16(r(3), r(4))
-	End Function
 
 	' Start measures until Stop; each frame is drawn on the chart.
 	Private Shared Sub Measure(ByVal f As Global.DORVALIN.form10)
@@ -74,7 +63,7 @@ Public Class FlowVelocityTests
 		System.IO.File.Delete(file)
 		OnScreen(1, Sub(f)
 						' Nothing measured yet: nothing to save.
-						Assert.Equal({Text(4520)}, Dialogs.Run(Sub() f.VProfileSaveButton.PerformClick()).Messages)
+						Assert.Equal({Res(4520)}, Dialogs.Run(Sub() f.VProfileSaveButton.PerformClick()).Messages)
 						Measure(f)
 						Assert.Empty(Dialogs.Run(Sub() f.VProfileSaveButton.PerformClick(), file).Messages)
 						Dim lines() As String = System.IO.File.ReadAllLines(file)
@@ -114,7 +103,7 @@ Public Class FlowVelocityTests
 						Assert.Empty(Dialogs.Run(Sub() f.CmdGraphSet.PerformClick(), choose).Messages)
 						Measure(f)
 						' Power on the Y axis, averaged over 5 frames.
-						Assert.Equal(Text(5004), f.C1Chart1.ChartArea.AxisY.Text)
+						Assert.Equal(Res(5004), f.C1Chart1.ChartArea.AxisY.Text)
 						Assert.Equal(0, gintDispMode)
 						Assert.Equal(5, gintDispCount)
 					End Sub)
@@ -134,13 +123,13 @@ Public Class FlowVelocityTests
 						f.RepeatPRFInput.Text = "64"
 						Try
 							Assert.Empty(Dialogs.Run(Sub() f.SetParameter.PerformClick()).Messages)
-							Assert.Equal(64, Holding(&H1F4))
+							Assert.Equal(64, HoldingWord(&H1F4))
 							Assert.Equal("64", f.RepeatPRFInput.Text)
 						Finally
 							f.RepeatPRFInput.Text = "128"
 							Dialogs.Run(Sub() f.SetParameter.PerformClick())
 						End Try
-						Assert.Equal(128, Holding(&H1F4))
+						Assert.Equal(128, HoldingWord(&H1F4))
 					End Sub)
 	End Sub
 
@@ -153,7 +142,7 @@ Public Class FlowVelocityTests
 						Assert.Empty(Dialogs.Run(Sub() f.SetParameter.PerformClick()).Messages)
 						Assert.Equal("idle", f.StatusBar2.Items(0).Text)
 						Assert.Equal("64", f.RepeatPRFInput.Text)
-						Assert.Equal(128, Holding(&H1F4))
+						Assert.Equal(128, HoldingWord(&H1F4))
 					End Sub)
 	End Sub
 
@@ -169,7 +158,7 @@ Public Class FlowVelocityTests
 													box.Controls.OfType(Of TextBox)().Single().Text = "1x" ' typed into the box
 													f.GainCheck.Focus()
 												End Sub)
-							Assert.Equal({Text(3920)}, d.Messages)
+							Assert.Equal({Res(3920)}, d.Messages)
 						Next
 					End Sub)
 	End Sub
@@ -180,11 +169,11 @@ Public Class FlowVelocityTests
 		System.IO.File.Delete(file)
 		OnScreen(2, Sub(f)
 						' Nothing read yet: nothing to save.
-						Assert.Equal({Text(3540) & Text(3130)}, Dialogs.Run(Sub() f.SaveInfButton.PerformClick(), file).Messages)
+						Assert.Equal({Res(3540) & Res(3130)}, Dialogs.Run(Sub() f.SaveInfButton.PerformClick(), file).Messages)
 						Assert.False(System.IO.File.Exists(file))
 						Assert.Empty(Dialogs.Run(Sub() f.ReadInfButton.PerformClick()).Messages)
 						Dim grid = f.DataGridView1
-						Assert.Equal({"1450", "20.5", "128", Text(3750), "4.500", "0.823", "1", "128"},
+						Assert.Equal({"1450", "20.5", "128", Res(3750), "4.500", "0.823", "1", "128"},
 									 {grid(2, 0).Value, grid(2, 1).Value, grid(2, 15).Value, grid(2, 16).Value, grid(2, 20).Value, grid(2, 21).Value, grid(2, 22).Value, grid(2, 23).Value})
 						Assert.Empty(Dialogs.Run(Sub() f.SaveInfButton.PerformClick(), file).Messages)
 						Dim lines() As String = System.IO.File.ReadAllLines(file)

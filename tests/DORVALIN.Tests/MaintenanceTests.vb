@@ -23,31 +23,11 @@ Public Class MaintenanceTests
 		USER_INFO = "User"
 	End Sub
 
-	Private Shared Function Res(ByVal n As Integer) As String
-		Return Global.DORVALIN.My.Resources.ResourceManager.GetString("str" & (BASE + n))
-	End Function
-
 	Private Shared Function TempFile(ByVal name As String) As String
 		Dim file As String = Path.Combine(Path.GetTempPath(), name)
 		System.IO.File.Delete(file)
 		Return file
 	End Function
-
-	' A holding word of the device, read with the program's own request.
-	Private Shared Function Holding(ByVal address As Integer) As Integer
-		Dim r() As Byte = Nothing
-		Assert.True(Device_Open())
-		Assert.True(Read_One(r, CByte(address >> 8), CByte(address And 255), 0, 1, 2))
-		Return ByteToUInt16(r(3), r(4))
-	End Function
-
-	' Puts a holding word back with a single-register write through the program's request function.
-	Private Shared Sub SetHolding(ByVal address As Integer, ByVal value As Integer)
-		Dim q() As Byte = {CByte(CShort(gstrCommStaitionNo)), 6, CByte(address >> 8), CByte(address And 255), CByte(value >> 8), CByte(value And 255), 0, 0}
-		Dim r(7) As Byte
-		Assert.True(Device_Open())
-		Assert.True(execProcess(q, 7, r, 7, 0))
-	End Sub
 
 	<Fact>
 	Public Sub WaveformIsDrawnCyclesUntilStopAndSavesToCsv()
@@ -118,10 +98,10 @@ Public Class MaintenanceTests
 				   f.txtTRWaitTim.Text = "12"
 				   d = Dialogs.Run(Sub() f.SetParameter.PerformClick())
 				   Assert.Empty(d.Messages)
-				   Assert.Equal(12, Holding(&H192))
+				   Assert.Equal(12, HoldingWord(&H192))
 				   Assert.Equal("12", f.txtTRWaitTim.Text)
-				   Assert.Equal(30, Holding(&H170))
-				   SetHolding(&H192, 10)
+				   Assert.Equal(30, HoldingWord(&H170))
+				   SetHoldingWord(&H192, 10)
 				   f.chkCheck.CheckState = CheckState.Unchecked
 				   Assert.Empty(Errors)
 				   CloseScreen()
@@ -143,10 +123,10 @@ Public Class MaintenanceTests
 				   f.txtIOutCheck.Text = "150"
 				   d = Dialogs.Run(Sub() f.SetParameter2.PerformClick())
 				   Assert.Empty(d.Messages)
-				   Assert.Equal(150, Holding(&H3CA))
+				   Assert.Equal(150, HoldingWord(&H3CA))
 				   Assert.Equal("150", f.txtIOutCheck.Text)
-				   Assert.Equal(3, Holding(&H370))
-				   SetHolding(&H3CA, 0)
+				   Assert.Equal(3, HoldingWord(&H370))
+				   SetHoldingWord(&H3CA, 0)
 				   f.chkCheck2.CheckState = CheckState.Unchecked
 				   Assert.Empty(Errors)
 				   CloseScreen()
@@ -160,7 +140,7 @@ Public Class MaintenanceTests
 				   Dim d = Dialogs.Run(Sub() f.SaveParameter2.PerformClick())
 				   Assert.Empty(d.Messages)
 				   Assert.EndsWith(Res(4040) & " ", f.StatusBar2.Items(0).Text)
-				   Assert.Equal(0, Holding(&H3A0))
+				   Assert.Equal(0, HoldingWord(&H3A0))
 				   Assert.True(f.SaveParameter2.Enabled)
 				   Assert.Empty(Errors)
 				   CloseScreen()
@@ -171,14 +151,14 @@ Public Class MaintenanceTests
 	Public Sub LeaveTestModeClearsItOnceThenRefuses()
 		UI.Run(Sub()
 				   Dim f = Open(3)
-				   Assert.Equal(1, Holding(&H3DA))
+				   Assert.Equal(1, HoldingWord(&H3DA))
 				   Dim d = Dialogs.Run(Sub() f.CmdReleaseTestMode.PerformClick(), DialogResult.OK)
 				   Assert.Equal({Res(7559)}, d.Messages)
-				   Assert.Equal(0, Holding(&H3DA))
+				   Assert.Equal(0, HoldingWord(&H3DA))
 				   ' Not in test mode any more: the meter is told nothing and the user is told so.
 				   d = Dialogs.Run(Sub() f.CmdReleaseTestMode.PerformClick(), DialogResult.OK, DialogResult.OK)
 				   Assert.Equal({Res(7559), Res(7560)}, d.Messages)
-				   SetHolding(&H3DA, 1)
+				   SetHoldingWord(&H3DA, 1)
 				   Assert.True(f.CmdReleaseTestMode.Enabled)
 				   Assert.Empty(Errors)
 				   CloseScreen()

@@ -4,31 +4,6 @@ Public Class RangeTests
 	' The range block: 35 holding words from 0x00DC (channel scales, range kind and type, full scale, limits, burnout).
 	Private Const Block As Integer = &HDC, Words As Integer = 35
 
-	' Holding words from the device through the program's own frame exchange (function 03).
-	Private Shared Function ReadHolding(ByVal address As Integer, ByVal count As Integer) As Byte()
-		Dim send_buff(7) As Byte, read_buff(4 + 2 * count) As Byte
-		send_buff(0) = CByte(CShort(gstrCommStaitionNo)) : send_buff(1) = 3
-		send_buff(2) = CByte(address >> 8) : send_buff(3) = CByte(address And 255) : send_buff(5) = CByte(count)
-		Assert.True(Device_Open())
-		Assert.True(execProcess(send_buff, 7, read_buff, CShort(4 + 2 * count), 0))
-		Device_Close()
-		Dim data(2 * count - 1) As Byte
-		Array.Copy(read_buff, 3, data, 0, 2 * count)
-		Return data
-	End Function
-
-	' Puts bytes back into holding space (function 10h), to restore what a test changed.
-	Private Shared Sub WriteHolding(ByVal address As Integer, ByVal data() As Byte)
-		Dim n As Integer = 7 + data.Length, send_buff(n + 1) As Byte, read_buff(7) As Byte
-		send_buff(0) = CByte(CShort(gstrCommStaitionNo)) : send_buff(1) = &H10
-		send_buff(2) = CByte(address >> 8) : send_buff(3) = CByte(address And 255)
-		send_buff(5) = CByte(data.Length \ 2) : send_buff(6) = CByte(data.Length)
-		data.CopyTo(send_buff, 7)
-		Assert.True(Device_Open())
-		Assert.True(execProcess(send_buff, CShort(n), read_buff, 7, 0))
-		Device_Close()
-	End Sub
-
 	' Opens the screen from the main window's Range button, every item box clear (as Form2_Load leaves it).
 	Private Shared Function OpenRange() As Form2
 		StartProgram()

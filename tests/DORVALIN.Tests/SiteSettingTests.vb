@@ -28,49 +28,24 @@ Public Class SiteSettingTests
 		Return CStr(If(site <= 16, f.DataGridView1.Item(1, site - 1), f.DataGridView2.Item(1, site - 17)).Value)
 	End Function
 
-	' The meter's holding registers from addr on (reply bytes 3...), through the program's own Modbus exchange.
-	Private Shared Function Regs(ByVal addr As Integer, ByVal words As Integer) As Byte()
-		Dim q(7) As Byte, r(4 + 2 * words) As Byte
-		q(0) = CByte(gstrCommStaitionNo) : q(1) = 3 : q(2) = CByte(addr >> 8) : q(3) = CByte(addr And 255) : q(5) = CByte(words)
-		Assert.True(Device_Open() AndAlso execProcess(q, 7, r, CShort(4 + 2 * words), 0))
-		Return r
-	End Function
-
 	Private Shared Function RegDouble(ByVal addr As Integer) As Double
 		Dim v As Double
-		getDouble(Regs(addr, 4), 3, 8, v)
+		getDouble(ReadHolding(addr, 4), 0, 8, v)
 		Return v
 	End Function
-
-	Private Shared Function RegWord(ByVal addr As Integer) As Integer
-		Dim r() As Byte = Regs(addr, 1)
-		Return r(3) * 256 + r(4)
-	End Function
-
-	Private Shared Sub WriteRegs(ByVal addr As Integer, ByVal data() As Byte)
-		Dim q(8 + data.Length) As Byte, r(7) As Byte
-		q(0) = CByte(gstrCommStaitionNo) : q(1) = &H10 : q(2) = CByte(addr >> 8) : q(3) = CByte(addr And 255)
-		q(5) = CByte(data.Length \ 2) : q(6) = CByte(data.Length)
-		data.CopyTo(q, 7)
-		Assert.True(Device_Open() AndAlso execProcess(q, CShort(8 + data.Length), r, 7, 0))
-	End Sub
 
 	Private Shared Sub WriteDouble(ByVal addr As Integer, ByVal v As Double)
 		Dim b(7) As Byte
 		Double2Hex(v, b)
-		WriteRegs(addr, b)
-	End Sub
-
-	Private Shared Sub WriteWord(ByVal addr As Integer, ByVal v As Integer)
-		WriteRegs(addr, New Byte() {CByte(v >> 8), CByte(v And 255)})
+		WriteHolding(addr, b)
 	End Sub
 
 	' The name the meter hands over for a site (the 0x03A4 handshake), or "" when the slot never gets ready.
 	Private Shared Function DeviceSiteName(ByVal site As Integer) As String
-		WriteWord(&H3A4, site)
+		SetHoldingWord(&H3A4, site)
 		Dim name As String = ""
-		If RegWord(&H3A4) = &HFFFD Then name = System.Text.Encoding.ASCII.GetString(Regs(&H310, 5), 3, 10)
-		WriteWord(&H3A4, 0)
+		If HoldingWord(&H3A4) = &HFFFD Then name = System.Text.Encoding.ASCII.GetString(ReadHolding(&H310, 5), 0, 10)
+		SetHoldingWord(&H3A4, 0)
 		Return name
 	End Function
 
@@ -88,7 +63,7 @@ Public Class SiteSettingTests
 				   ' The active site (0x03A6 = 1) is chosen again after the scan.
 				   Assert.Equal("PUMP_A    ", f.txtSiteName.Text)
 				   Assert.True(f.Option1.Checked)
-				   Assert.Equal(1, RegWord(&H3A6))
+				   Assert.Equal(1, HoldingWord(&H3A6))
 				   Close()
 			   End Sub)
 	End Sub
@@ -238,12 +213,12 @@ Public Class SiteSettingTests
 					   Assert.Equal("12.5", f.DAMPINGText.Text)
 					   Assert.Equal("0.012", f.ZEROText.Text)
 					   Assert.Equal("1.05", f.SPANText.Text)
-					   Assert.Equal(3, RegWord(&H2E0))
+					   Assert.Equal(3, HoldingWord(&H2E0))
 					   Assert.Equal(12.5, RegDouble(&H2EC))
 					   Assert.Equal(0.012, RegDouble(&H2F4))
 					   Assert.Equal(1.05, RegDouble(&H2FC))
 				   Finally
-					   WriteWord(&H2E0, 8) : WriteDouble(&H2EC, 5.0) : WriteDouble(&H2F4, 0) : WriteDouble(&H2FC, 0)
+					   SetHoldingWord(&H2E0, 8) : WriteDouble(&H2EC, 5.0) : WriteDouble(&H2F4, 0) : WriteDouble(&H2FC, 0)
 				   End Try
 				   Close()
 			   End Sub)
@@ -260,7 +235,7 @@ Public Class SiteSettingTests
 				   Try
 					   Dim d = Dialogs.Run(Sub() f.ReadParameter.PerformClick())
 					   Assert.Empty(d.Messages)
-					   Assert.Equal(2, RegWord(&H3A6))
+					   Assert.Equal(2, HoldingWord(&H3A6))
 					   Assert.Equal("114.3", f.OUTER_DIAMETERText.Text)
 					   Assert.Equal("5.0", f.DAMPINGText.Text)
 					   f.OUTER_DIAMETERText.Text = "150" : f.DAMPINGText.Text = "7.5"
@@ -274,7 +249,7 @@ Public Class SiteSettingTests
 					   WriteDouble(&H2A4, 114.3) : WriteDouble(&H2EC, 5.0)
 					   f.Select_SiteNum(1)
 				   End Try
-				   Assert.Equal(1, RegWord(&H3A6))
+				   Assert.Equal(1, HoldingWord(&H3A6))
 				   Close()
 			   End Sub)
 	End Sub
@@ -286,14 +261,14 @@ Public Class SiteSettingTests
 				   Dim d = Dialogs.Run(Sub() f.SaveParameter.PerformClick())
 				   Assert.Empty(d.Messages)
 				   Assert.EndsWith("Settings saved to file. ", f.StatusBar2.Items(0).Text)
-				   Assert.Equal(0, RegWord(&H3A0))
+				   Assert.Equal(0, HoldingWord(&H3A0))
 				   ' A meter whose save word never comes back to 0 is reported.
-				   WriteWord(&H3A0, 5)
+				   SetHoldingWord(&H3A0, 5)
 				   Try
 					   d = Dialogs.Run(Sub() f.SaveParameter.PerformClick())
 					   Assert.Equal({"The settings could not be saved to the file."}, d.Messages)
 				   Finally
-					   WriteWord(&H3A0, 0)
+					   SetHoldingWord(&H3A0, 0)
 				   End Try
 				   Close()
 			   End Sub)
@@ -306,16 +281,16 @@ Public Class SiteSettingTests
 				   Try
 					   Dim d = Dialogs.Run(Sub() f.CmdBtnAdjust.PerformClick(), DialogResult.OK)
 					   Assert.Equal({"Start the zero calibration? Keep the pipe full of fluid and the flow stopped.", "Zero calibration  finished."}, d.Messages)
-					   Assert.Equal(1, RegWord(&H368))
+					   Assert.Equal(1, HoldingWord(&H368))
 					   Assert.False(App.frmWait.Visible)
 					   d = Dialogs.Run(Sub() f.CmdBtnClear.PerformClick(), DialogResult.Cancel)
 					   Assert.Equal({"Clear the zero calibration value?"}, d.Messages)
-					   Assert.Equal(1, RegWord(&H368))
+					   Assert.Equal(1, HoldingWord(&H368))
 					   d = Dialogs.Run(Sub() f.CmdBtnClear.PerformClick(), DialogResult.OK)
 					   Assert.Equal({"Clear the zero calibration value?", "Zero calibration  finished."}, d.Messages)
-					   Assert.Equal(0, RegWord(&H368))
+					   Assert.Equal(0, HoldingWord(&H368))
 				   Finally
-					   WriteWord(&H368, 0)
+					   SetHoldingWord(&H368, 0)
 				   End Try
 				   Close()
 			   End Sub)

@@ -1,38 +1,13 @@
 ' The System settings screen (frmSystem) with its clock (frmTimeSet) and analog input calibration (frmAIDI).
 Public Class SystemTests
 
-	' The device's holding registers from addr on, read with the program's own exchange.
-	Private Shared Function Hold(ByVal addr As Integer, ByVal words As Integer) As Byte()
-		Dim q(7) As Byte, r(4 + 2 * words) As Byte
-		q(0) = CByte(CShort(gstrCommStaitionNo)) : q(1) = 3 : q(2) = CByte(addr >> 8) : q(3) = CByte(addr And 255) : q(5) = CByte(words)
-		Assert.True(Device_Open())
-		Assert.True(execProcess(q, 7, r, 4 + 2 * words, 0))
-		Device_Close()
-		Dim data(2 * words - 1) As Byte
-		Array.Copy(r, 3, data, 0, 2 * words)
-		Return data
-	End Function
-
-	Private Shared Function Word(ByVal addr As Integer) As Integer
-		Dim b() As Byte = Hold(addr, 1)
-		Return b(0) * 256 + b(1)
-	End Function
-
-	' Writes one holding register (function 06) with the program's own exchange.
-	Private Shared Sub SetWord(ByVal addr As Integer, ByVal value As Integer)
-		Dim q(7) As Byte, r(7) As Byte
-		q(0) = CByte(CShort(gstrCommStaitionNo)) : q(1) = 6 : q(2) = CByte(addr >> 8) : q(3) = CByte(addr And 255)
-		q(4) = CByte(value >> 8) : q(5) = CByte(value And 255)
-		Assert.True(Device_Open())
-		Assert.True(execProcess(q, 7, r, 7, 0))
-		Device_Close()
-	End Sub
-
 	' Runs body on the screen, opened from the main window as a user does; closes it again however body ends.
 	Private Shared Sub OnScreen(ByVal body As Action(Of frmSystem))
 		UI.Run(Sub()
 				   StartProgram()
 				   App.MDIForm1.CmdSystemSet.PerformClick()
+				   ' The button toggles: where a screen left by another test still had it marked, the first click closed that.
+				   If Not WaitFor(Function() App.frmSystem.Visible, 2) Then App.MDIForm1.CmdSystemSet.PerformClick()
 				   Assert.True(WaitFor(Function() App.frmSystem.Visible, 5))
 				   Dim f As frmSystem = App.frmSystem
 				   Errors.Clear()
@@ -45,10 +20,6 @@ Public Class SystemTests
 				   End Try
 			   End Sub)
 	End Sub
-
-	Private Shared Function Str(ByVal n As Integer) As String
-		Return Global.DORVALIN.My.Resources.ResourceManager.GetString("str" & (BASE + n))
-	End Function
 
 	<Fact>
 	Public Sub Tab1ReadsAndWritesTheBaseSettings()
@@ -65,9 +36,9 @@ Public Class SystemTests
 				   Assert.Empty(d.Messages)
 				   Assert.Equal("12", f.txtOffLight.Text)
 				   Assert.Equal({0, 0}, {f.cmbTimeSet.SelectedIndex, f.cmbPrint.SelectedIndex})
-				   Assert.Equal(New Byte() {0, 12, 0, 0, 0, 0, 0, 0, 0, 1}, Hold(&H122, 5))
-				   Assert.EndsWith(Str(4007) & " ", f.StatusBar2.Items(0).Text)
-				   SetWord(&H122, 5) : SetWord(&H124, 2) : SetWord(&H128, 1)
+				   Assert.Equal(New Byte() {0, 12, 0, 0, 0, 0, 0, 0, 0, 1}, ReadHolding(&H122, 5))
+				   Assert.EndsWith(Res(4007) & " ", f.StatusBar2.Items(0).Text)
+				   SetHoldingWord(&H122, 5) : SetHoldingWord(&H124, 2) : SetHoldingWord(&H128, 1)
 			 End Sub)
 	End Sub
 
@@ -87,9 +58,9 @@ Public Class SystemTests
 				   Assert.Empty(d.Messages)
 				   Assert.Equal(1, f.cmbAI2.SelectedIndex)
 				   Assert.Equal("4100", f.txtAdjust.Text)
-				   Assert.Equal(New Byte() {0, 1, 0, 2, 0, 1}, Hold(&H132, 3))
-				   Assert.Equal(New Byte() {&H10, &H4, &H4E, &H20}, Hold(&H364, 2))
-				   SetWord(&H136, 3) : SetWord(&H364, 4000)
+				   Assert.Equal(New Byte() {0, 1, 0, 2, 0, 1}, ReadHolding(&H132, 3))
+				   Assert.Equal(New Byte() {&H10, &H4, &H4E, &H20}, ReadHolding(&H364, 2))
+				   SetHoldingWord(&H136, 3) : SetHoldingWord(&H364, 4000)
 			 End Sub)
 	End Sub
 
@@ -108,12 +79,12 @@ Public Class SystemTests
 				   Assert.Empty(d.Messages)
 				   Assert.Equal(55.0, CDbl(f.txtConfTemp1.Text))
 				   Assert.Equal(0, f.cmbMode.SelectedIndex)
-				   Assert.Equal(0, Word(&H148))
-				   Assert.Equal(New Byte() {&H40, &H10, &HBE, &H76, &HC8, &HB4, &H39, &H58}, Hold(&H14C, 4))
+				   Assert.Equal(0, HoldingWord(&H148))
+				   Assert.Equal(New Byte() {&H40, &H10, &HBE, &H76, &HC8, &HB4, &H39, &H58}, ReadHolding(&H14C, 4))
 				   Dim b() As Byte = BitConverter.GetBytes(55.0)
 				   Array.Reverse(b)
-				   Assert.Equal(b, Hold(&H158, 4))
-				   SetWord(&H148, 1) : SetWord(&H158, &H404E) : SetWord(&H15A, 0)
+				   Assert.Equal(b, ReadHolding(&H158, 4))
+				   SetHoldingWord(&H148, 1) : SetHoldingWord(&H158, &H404E) : SetHoldingWord(&H15A, 0)
 			 End Sub)
 	End Sub
 
@@ -122,13 +93,13 @@ Public Class SystemTests
 		OnScreen(Sub(f)
 				   Dim d = Dialogs.Run(Sub() f.CmdSystemSave.PerformClick())
 				   Assert.Empty(d.Messages)
-				   Assert.EndsWith(Str(4040) & " ", f.StatusBar2.Items(0).Text)
-				   Assert.Equal(0, Word(&H3A0))
+				   Assert.EndsWith(Res(4040) & " ", f.StatusBar2.Items(0).Text)
+				   Assert.Equal(0, HoldingWord(&H3A0))
 				   ' A meter that never reports the save word idle: the code's message after its retries.
-				   SetWord(&H3A0, 2)
+				   SetHoldingWord(&H3A0, 2)
 				   d = Dialogs.Run(Sub() f.CmdSystemSave.PerformClick(), DialogResult.OK)
-				   SetWord(&H3A0, 0)
-				   Assert.Equal({Str(3960)}, d.Messages)
+				   SetHoldingWord(&H3A0, 0)
+				   Assert.Equal({Res(3960)}, d.Messages)
 			 End Sub)
 	End Sub
 
@@ -136,7 +107,7 @@ Public Class SystemTests
 	Public Sub ClockWritesTheDateAndTimeEntered()
 		OnScreen(Sub(f)
 				   f.chkTime.CheckState = CheckState.Checked
-				   Dim before() As Byte = Hold(&H12C, 3)
+				   Dim before() As Byte = ReadHolding(&H12C, 3)
 				   ' A month the check refuses: its message, nothing sent, the dialog stays open.
 				   Dim refused As Dialogs = Nothing, stayed As Boolean
 				   Dialogs.Run(Sub() f.CmdTimeSet.PerformClick(), New Action(Of Form)(
@@ -146,9 +117,9 @@ Public Class SystemTests
 								   stayed = t.Visible
 								   CType(t, frmTimeSet).CmdCancel.PerformClick()
 							   End Sub))
-				   Assert.Equal({Str(7538) & " " & Str(3930)}, refused.Messages)
+				   Assert.Equal({Res(7538) & " " & Res(3930)}, refused.Messages)
 				   Assert.True(stayed)
-				   Assert.Equal(before, Hold(&H12C, 3))
+				   Assert.Equal(before, ReadHolding(&H12C, 3))
 				   Dim d = Dialogs.Run(Sub() f.CmdTimeSet.PerformClick(), New Action(Of Form)(
 									   Sub(t)
 										   With CType(t, frmTimeSet)
@@ -158,7 +129,7 @@ Public Class SystemTests
 										   End With
 									   End Sub))
 				   Assert.Empty(d.Messages)
-				   Assert.Equal(New Byte() {20, 31, 7, 9, 13, 45}, Hold(&H12C, 3))
+				   Assert.Equal(New Byte() {20, 31, 7, 9, 13, 45}, ReadHolding(&H12C, 3))
 			 End Sub)
 	End Sub
 
@@ -166,12 +137,12 @@ Public Class SystemTests
 	Public Sub MemoryClearWritesItsCommandAfterConfirmation()
 		OnScreen(Sub(f)
 				   Dim d = Dialogs.Run(Sub() f.CmdMemClear.PerformClick(), DialogResult.Cancel)
-				   Assert.Equal({Str(4501)}, d.Messages)
-				   Assert.Equal(0, Word(&H3A2))
+				   Assert.Equal({Res(4501)}, d.Messages)
+				   Assert.Equal(0, HoldingWord(&H3A2))
 				   d = Dialogs.Run(Sub() f.CmdMemClear.PerformClick(), DialogResult.OK, DialogResult.OK)
-				   Assert.Equal({Str(4501), Str(4008)}, d.Messages)
-				   Assert.Equal(1, Word(&H3A2))
-				   SetWord(&H3A2, 0)
+				   Assert.Equal({Res(4501), Res(4008)}, d.Messages)
+				   Assert.Equal(1, HoldingWord(&H3A2))
+				   SetHoldingWord(&H3A2, 0)
 			 End Sub)
 	End Sub
 
@@ -180,12 +151,12 @@ Public Class SystemTests
 		OnScreen(Sub(f)
 				   f.SSTab1.SelectedIndex = 1
 				   Dim d = Dialogs.Run(Sub() f.CmdTestMode.PerformClick(), DialogResult.OK)
-				   Assert.Equal({Str(7559)}, d.Messages)
-				   Assert.Equal(0, Word(&H3DA))
+				   Assert.Equal({Res(7559)}, d.Messages)
+				   Assert.Equal(0, HoldingWord(&H3DA))
 				   ' Not in test mode any more: the code's refusal, nothing written.
 				   d = Dialogs.Run(Sub() f.CmdTestMode.PerformClick(), DialogResult.OK, DialogResult.OK)
-				   Assert.Equal({Str(7559), Str(7560)}, d.Messages)
-				   SetWord(&H3DA, 1)
+				   Assert.Equal({Res(7559), Res(7560)}, d.Messages)
+				   SetHoldingWord(&H3DA, 1)
 			 End Sub)
 	End Sub
 
@@ -210,11 +181,11 @@ Public Class SystemTests
 											   If Not ai.IsDisposed Then ai.Close()
 										   End Sub))
 					   Assert.Empty(d.Messages)
-					   Assert.EndsWith(Str(c.Half), texts(0))
-					   Assert.Equal({Str(c.Done), "True"}, {texts(1), texts(2)})
-					   Assert.Equal(7, Word(c.Reg))
+					   Assert.EndsWith(Res(c.Half), texts(0))
+					   Assert.Equal({Res(c.Done), "True"}, {texts(1), texts(2)})
+					   Assert.Equal(7, HoldingWord(c.Reg))
 					   Assert.True(App.MDIForm1.Enabled) ' the dialog gave the program back
-					   SetWord(c.Reg, 0)
+					   SetHoldingWord(c.Reg, 0)
 				   Next
 			 End Sub)
 	End Sub
@@ -224,14 +195,14 @@ Public Class SystemTests
 		OnScreen(Sub(f)
 				   f.SSTab1.SelectedIndex = 1
 				   f.chkSystemONOFF2.CheckState = CheckState.Checked
-				   SetWord(&H352, 5) ' neither idle (0) nor done (7)
+				   SetHoldingWord(&H352, 5) ' neither idle (0) nor done (7)
 				   Dim refused As Dialogs = Nothing
 				   Dialogs.Run(Sub() f.CmdCH14mA20.PerformClick(), New Action(Of Form)(
 							   Sub(a) refused = Dialogs.Run(Sub() CType(a, frmAIDI).cmdGo.PerformClick(), DialogResult.OK)))
-				   Assert.Equal({"4" & Str(7004) & " 【ｽﾃｰﾀｽ】> 5"}, refused.Messages)
-				   Assert.Equal(5, Word(&H352))
+				   Assert.Equal({"4" & Res(7004) & " 【ｽﾃｰﾀｽ】> 5"}, refused.Messages)
+				   Assert.Equal(5, HoldingWord(&H352))
 				   Assert.True(App.MDIForm1.Enabled)
-				   SetWord(&H352, 0)
+				   SetHoldingWord(&H352, 0)
 			   End Sub)
 	End Sub
 
@@ -245,7 +216,7 @@ Public Class SystemTests
 										   f.chkTime.Focus()
 										   WaitFor(Function() False, 0.3)
 									   End Sub, DialogResult.OK)
-				   Assert.Equal({Str(3920)}, d.Messages)
+				   Assert.Equal({Res(3920)}, d.Messages)
 				   f.txtOffLight.Text = ""
 			 End Sub)
 	End Sub
