@@ -48,7 +48,8 @@ Public Class Dialogs
 				Dim owner As Object = f.GetType().GetField("owner", Hidden).GetValue(f)
 				If TypeOf owner Is FileDialog AndAlso TypeOf a Is String Then
 					CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(owner), ComboBox).Text = CStr(a)
-					CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(owner), Button).PerformClick()
+					' Clicked once this tick is over, so a message box it opens (e.g. "overwrite?") gets answered too.
+					f.BeginInvoke(New MethodInvoker(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(owner), Button).PerformClick))
 				Else
 					f.DialogResult = DialogResult.Cancel
 				End If

@@ -199,7 +199,7 @@ Public Class MaintenanceTests
 				   f.chkAllRead.CheckState = CheckState.Checked
 				   ' The dump's file may not be the settings file; Read stays off until a file is chosen.
 				   Dim d = Dialogs.Run(Sub() f.CmdSaveFileSet.PerformClick(), INI_FILENAME)
-				   Assert.Equal({Res(4510)}, d.Messages)
+				   Assert.Equal(Res(4510), d.Messages.Last()) ' after the dialog's own "overwrite?" where the file exists
 				   Assert.False(f.CmdReadGo.Enabled)
 
 				   Dim file As String = TempFile("maint_all.csv")
