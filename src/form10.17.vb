@@ -32,7 +32,9 @@ Partial Friend Class form10
                     '保守点検者の場合
                 Case Else
                     ' Both calls use index 0 because the tabs shift left after each removal, so
-                    ' this drops the first two tabs and keeps the one that was third.
+                    ' this drops the first two tabs and keeps the one that was third. That one is selected
+                    ' first: Mono leaves a page blank when the selected page is removed from under it.
+                    .SSTab1.SelectedIndex = 2
                     .SSTab1.TabPages.RemoveAt(0)
                     .SSTab1.TabPages.RemoveAt(0)
 

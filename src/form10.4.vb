@@ -38,9 +38,9 @@ Partial Friend Class form10
 
             DataGridView1.Rows.Clear()
             ' Rows.Clear runs first so that a repeated call rebuilds the list instead of appending
-            ' a second set of rows. The loop adds rows 0 to 30, and the cells below are then
+            ' a second set of rows. The loop adds rows 0 to 31, and the cells below are then
             ' filled by fixed row index.
-            For i = 0 To 30
+            For i = 0 To 31
                 .Rows.Add()
             Next i
 

@@ -30,7 +30,9 @@ Partial Friend Class frmMaintenance
 				Case Else
 					' Tabs are removed from the highest index down, so the lower indices still
 					' point at the intended pages. Removing index 0 first would shift the others
-					' and take out the wrong tabs, or fail at index 3.
+					' and take out the wrong tabs, or fail at index 3. The page that stays is selected first:
+					' Mono leaves a page blank when the selected page is removed from under it.
+					.SSTab1.SelectedIndex = 1
 					.SSTab1.TabPages.RemoveAt(3)
 					.SSTab1.TabPages.RemoveAt(2)
 					.SSTab1.TabPages.RemoveAt(0)

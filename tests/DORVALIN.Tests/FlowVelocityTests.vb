@@ -3,13 +3,14 @@ Imports System.IO
 
 Public Class FlowVelocityTests
 
-	' Opens the screen from the main window as a service user (who gets all three tabs) on the given tab, and runs body.
-	Private Shared Sub OnScreen(ByVal tab As Integer, ByVal body As Action(Of Global.DORVALIN.form10))
+	' Opens the screen from the main window as a service user (who gets all three tabs), or as another, on the given tab,
+	' and runs body.
+	Private Shared Sub OnScreen(ByVal tab As Integer, ByVal body As Action(Of Global.DORVALIN.form10), Optional ByVal asUser As String = "Service")
 		UI.Run(Sub()
 				   StartProgram()
 				   Dim user As String = USER_INFO
 				   Try
-					   USER_INFO = "Service"
+					   USER_INFO = asUser
 					   App.MDIForm1.CmdFlowVelocity.PerformClick()
 					   Assert.True(WaitFor(Function() App.form10.Visible, 5))
 					   App.form10.SSTab1.SelectedIndex = tab
@@ -88,6 +89,28 @@ Public Class FlowVelocityTests
 						f.chkDemo_Sel.CheckState = CheckState.Unchecked
 					End Sub)
 		System.IO.File.Delete(file)
+	End Sub
+
+	<Fact>
+	Public Sub PlainUserGetsTheDeviceInformationPage()
+		OnScreen(0, Sub(f)
+						Assert.Equal(1, f.SSTab1.TabCount)
+						Assert.True(f.ReadInfButton.Visible, "the page is not shown")
+						Assert.Empty(Dialogs.Run(Sub() f.ReadInfButton.PerformClick()).Messages)
+						Assert.Equal("1450", f.DataGridView1(2, 0).Value)
+					End Sub, "User")
+	End Sub
+
+	<Fact>
+	Public Sub InstantaneousOptionsNameTheValueTheyShow()
+		OnScreen(1, Sub(f)
+						f.optSyunji(0).Checked = True
+						Measure(f)
+						Assert.Equal({"Flow rate", "[m3/h]"}, {f.optSyunji(0).Text, f.lblUnit_Data.Text})
+						f.optSyunji(1).Checked = True
+						Measure(f)
+						Assert.Equal({"Velocity", "[m/s]"}, {f.optSyunji(1).Text, f.lblUnit_Data.Text})
+					End Sub)
 	End Sub
 
 	<Fact>
@@ -180,6 +203,9 @@ Public Class FlowVelocityTests
 						Assert.Equal(2 + 32, lines.Length)
 						Assert.Equal(grid(0, 0).Value & ",1450," & grid(1, 0).Value, lines(2))
 						Assert.Equal(grid(0, 21).Value & ",0.823," & grid(1, 21).Value, lines(2 + 21))
+						' The 32nd item (range type) shows on the grid as it is saved.
+						Assert.Equal(grid(0, 31).Value & "," & grid(2, 31).Value & "," & grid(1, 31).Value, lines(2 + 31))
+						Assert.NotEmpty(CStr(grid(2, 31).Value))
 					End Sub)
 		System.IO.File.Delete(file)
 	End Sub

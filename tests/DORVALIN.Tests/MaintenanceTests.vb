@@ -2,13 +2,13 @@
 ' of all settings, against the device stand-in and its example image.
 Public Class MaintenanceTests
 
-	' Opens the screen from the main window as a service user (who sees all four tabs) and shows the given tab.
-	Private Shared Function Open(ByVal tab As Integer) As frmMaintenance
+	' Opens the screen from the main window as a service user (who sees all four tabs), or as another, and shows the given tab.
+	Private Shared Function Open(ByVal tab As Integer, Optional ByVal asUser As String = "Service") As frmMaintenance
 		StartProgram()
 		For Each shown As Form In Application.OpenForms.OfType(Of frmMaintenance)().ToArray() ' loaded for another user
 			Dialogs.Run(Sub() shown.Close())
 		Next
-		USER_INFO = "Service"
+		USER_INFO = asUser
 		Dim d = Dialogs.Run(Sub() App.MDIForm1.CmdMaintenance.PerformClick())
 		Assert.Empty(d.Messages)
 		Assert.True(WaitFor(Function() App.frmMaintenance.Visible, 5))
@@ -63,6 +63,24 @@ Public Class MaintenanceTests
 				   Assert.Equal("[2]" & String.Concat(Enumerable.Repeat(",658", cycles)), lines(4))
 				   Assert.Equal("[1024]" & String.Concat(Enumerable.Repeat(",300", cycles)), lines(1026))
 				   Assert.Empty(Errors)
+				   CloseScreen()
+			   End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub PlainUserGetsTheWaveformPage()
+		UI.Run(Sub()
+				   Dim f = Open(0, "User")
+				   Assert.Equal(1, f.SSTab1.TabCount)
+				   Assert.True(f.ProfileStartButton.Visible, "the page is not shown")
+				   Dim stopper As New Timer With {.Interval = 800}
+				   AddHandler stopper.Tick, Sub()
+												stopper.Stop()
+												f.ProfileStopButton.PerformClick()
+											End Sub
+				   stopper.Start()
+				   Assert.Empty(Dialogs.Run(Sub() f.ProfileStartButton.PerformClick()).Messages)
+				   Assert.Equal(1024, f.C1Chart1.ChartGroups(0).ChartData.SeriesList(0).Y.Count)
 				   CloseScreen()
 			   End Sub)
 	End Sub
