@@ -576,6 +576,10 @@ Partial Friend Class frmSiteSetting
 
         '---------- フォントの設定 ----------
         Font_Set(Me.Controls)
+        ' The site lists keep their 16 px rows beside the option buttons, so their cells take a 7 pt font: a line of
+        ' text is only drawn (under Mono) where it fits whole.
+        DataGridView1.DefaultCellStyle.Font = New Font(DataGridView1.DefaultCellStyle.Font.FontFamily, 7.0!)
+        DataGridView2.DefaultCellStyle.Font = New Font(DataGridView2.DefaultCellStyle.Font.FontFamily, 7.0!)
 
         'コントロールボックス消去
         Me.ControlBox = False

@@ -391,7 +391,7 @@ Partial Friend Class frmSystem
 	Private Sub txtAdjust_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAdjust.Leave
         ' An invalid entry keeps focus and stores nothing, so the saved value for the range stays
         ' as it was.
-        rinf = chkNumeric(txtAdjust.Value, Len(txtAdjust.Value))
+        rinf = chkNumeric(txtAdjust.Value, Len(CStr(txtAdjust.Value)))
         If rinf < 0 Then
             txtAdjust.Focus()
             Exit Sub

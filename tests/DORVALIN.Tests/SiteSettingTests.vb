@@ -1,5 +1,7 @@
 ' The site setting screen (frmSiteSetting): the site list, registering and deleting a site, pipe and sensor settings,
 ' units, damping, zero and span, reading and setting all of a chosen site, saving to the meter's memory, zero calibration.
+Imports System.Drawing
+
 Public Class SiteSettingTests
 
 	' Opens the screen from the main window, on the given tab.
@@ -49,6 +51,15 @@ Public Class SiteSettingTests
 		Return name
 	End Function
 
+	' Whether the grid, as it paints itself, draws anything into a cell (pixels other than the cell's own background).
+	Private Shared Function Drawn(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer) As Boolean
+		Dim bmp As New Bitmap(grid.Width, grid.Height)
+		grid.DrawToBitmap(bmp, New Rectangle(Point.Empty, grid.Size))
+		Dim r As Rectangle = grid.GetCellDisplayRectangle(col, row, False)
+		Return Enumerable.Range(r.Left + 1, r.Width - 3).Any(Function(x) Enumerable.Range(r.Top + 1, r.Height - 3).Any(
+			Function(y) bmp.GetPixel(x, y) <> bmp.GetPixel(r.Left + 1, r.Top + 1)))
+	End Function
+
 	<Fact>
 	Public Sub SiteListShowsTheNamesTheMeterHolds()
 		UI.Run(Sub()
@@ -60,6 +71,8 @@ Public Class SiteSettingTests
 				   For Each empty In {3, 16, 17, 32}
 					   Assert.Equal("", NameCell(f, empty))
 				   Next
+				   ' On screen: site 2's number and name are drawn, the empty slot 3 stays blank.
+				   Assert.Equal({True, True, False}, {Drawn(f.DataGridView1, 0, 1), Drawn(f.DataGridView1, 1, 1), Drawn(f.DataGridView1, 1, 2)})
 				   ' The active site (0x03A6 = 1) is chosen again after the scan.
 				   Assert.Equal("PUMP_A    ", f.txtSiteName.Text)
 				   Assert.True(f.Option1.Checked)

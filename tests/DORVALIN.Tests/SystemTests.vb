@@ -221,4 +221,21 @@ Public Class SystemTests
 			 End Sub)
 	End Sub
 
+	<Fact>
+	Public Sub AdjustValueLeftIsKeptForItsRange()
+		OnScreen(Sub(f)
+				   f.SSTab1.SelectedIndex = 1
+				   f.Rdo4mA.Checked = True
+				   f.chkSystemONOFF2.CheckState = CheckState.Checked
+				   f.txtAdjust.Focus()
+				   f.txtAdjust.Controls.OfType(Of TextBox)().Single().Text = "6200" ' typed into the box
+				   f.cmbAI2.Focus()
+				   Assert.False(f.txtAdjust.Focused)
+				   f.Rdo20mA.Checked = True
+				   Assert.NotEqual("6200", f.txtAdjust.Text)
+				   f.Rdo4mA.Checked = True
+				   Assert.Equal("6200", f.txtAdjust.Text)
+			 End Sub)
+	End Sub
+
 End Class
