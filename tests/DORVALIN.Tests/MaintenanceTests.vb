@@ -23,6 +23,17 @@ Public Class MaintenanceTests
 		USER_INFO = "User"
 	End Sub
 
+	' Clicks Start and, after the given milliseconds, Stop; the messages shown meanwhile.
+	Private Shared Function StartThenStop(ByVal f As frmMaintenance, ByVal ms As Integer) As List(Of String)
+		Dim stopper As New Timer With {.Interval = ms}
+		AddHandler stopper.Tick, Sub()
+									 stopper.Stop()
+									 f.ProfileStopButton.PerformClick()
+								 End Sub
+		stopper.Start()
+		Return Dialogs.Run(Sub() f.ProfileStartButton.PerformClick()).Messages
+	End Function
+
 	Private Shared Function TempFile(ByVal name As String) As String
 		Dim file As String = Path.Combine(Path.GetTempPath(), name)
 		System.IO.File.Delete(file)
@@ -33,14 +44,7 @@ Public Class MaintenanceTests
 	Public Sub WaveformIsDrawnCyclesUntilStopAndSavesToCsv()
 		UI.Run(Sub()
 				   Dim f = Open(1)
-				   Dim stopper As New Timer With {.Interval = 1200}
-				   AddHandler stopper.Tick, Sub()
-												stopper.Stop()
-												f.ProfileStopButton.PerformClick()
-											End Sub
-				   stopper.Start()
-				   Dim d = Dialogs.Run(Sub() f.ProfileStartButton.PerformClick())
-				   Assert.Empty(d.Messages)
+				   Assert.Empty(StartThenStop(f, 1200))
 				   ' The handler's capture loop has ended on Stop: the screen is usable again.
 				   Assert.False(gblnMeasProcessFlag)
 				   Assert.True(f.ProfileStartButton.Enabled)
@@ -52,7 +56,7 @@ Public Class MaintenanceTests
 				   Assert.Equal(300.0, s.Y(1023))
 
 				   Dim file As String = TempFile("maint_wave.csv")
-				   d = Dialogs.Run(Sub() f.ProfileSaveButton.PerformClick(), file)
+				   Dim d = Dialogs.Run(Sub() f.ProfileSaveButton.PerformClick(), file)
 				   Assert.Empty(d.Messages)
 				   Dim lines() As String = System.IO.File.ReadAllLines(file)
 				   ' One column per captured cycle, each with a time stamp; rows [1]..[1024] are the samples.
@@ -73,13 +77,7 @@ Public Class MaintenanceTests
 				   Dim f = Open(0, "User")
 				   Assert.Equal(1, f.SSTab1.TabCount)
 				   Assert.True(f.ProfileStartButton.Visible, "the page is not shown")
-				   Dim stopper As New Timer With {.Interval = 800}
-				   AddHandler stopper.Tick, Sub()
-												stopper.Stop()
-												f.ProfileStopButton.PerformClick()
-											End Sub
-				   stopper.Start()
-				   Assert.Empty(Dialogs.Run(Sub() f.ProfileStartButton.PerformClick()).Messages)
+				   Assert.Empty(StartThenStop(f, 800))
 				   Assert.Equal(1024, f.C1Chart1.ChartGroups(0).ChartData.SeriesList(0).Y.Count)
 				   CloseScreen()
 			   End Sub)
