@@ -8,6 +8,7 @@ Public Class FlowVelocityTests
 	Private Shared Sub OnScreen(ByVal tab As Integer, ByVal body As Action(Of Global.DORVALIN.form10), Optional ByVal asUser As String = "Service")
 		UI.Run(Sub()
 				   StartProgram()
+				   CloseLeftOpen(Of Global.DORVALIN.form10)()
 				   Dim user As String = USER_INFO
 				   Try
 					   USER_INFO = asUser

@@ -5,9 +5,7 @@ Public Class MaintenanceTests
 	' Opens the screen from the main window as a service user (who sees all four tabs), or as another, and shows the given tab.
 	Private Shared Function Open(ByVal tab As Integer, Optional ByVal asUser As String = "Service") As frmMaintenance
 		StartProgram()
-		For Each shown As Form In Application.OpenForms.OfType(Of frmMaintenance)().ToArray() ' loaded for another user
-			Dialogs.Run(Sub() shown.Close())
-		Next
+		CloseLeftOpen(Of frmMaintenance)()
 		USER_INFO = asUser
 		Dim d = Dialogs.Run(Sub() App.MDIForm1.CmdMaintenance.PerformClick())
 		Assert.Empty(d.Messages)

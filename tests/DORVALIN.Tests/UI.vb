@@ -59,6 +59,13 @@ Public Module UI
 		Return True
 	End Function
 
+	''' <summary>Closes the screens of type T that another test left open (loaded for that test's user).</summary>
+	Public Sub CloseLeftOpen(Of T As Form)()
+		For Each shown As Form In Application.OpenForms.OfType(Of T)().ToArray()
+			Dialogs.Run(Sub() shown.Close())
+		Next
+	End Sub
+
 	''' <summary>Starts the program as a user does, once: the splash reads DORVALIN.ini, talks to the device and opens MDIForm1.</summary>
 	Public Sub StartProgram()
 		If App.MDIForm1.Visible Then Return
