@@ -457,6 +457,9 @@ Partial Friend Class form10
 PROC_ERR:
         'Ver.2.2 Mod 2017/01/20
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MSG_TITLE)
+        End If
     End Sub
     Private Sub SetInfData(ByRef strFileName As String, ByRef sMeasureLine As String)
         Dim i As Short
