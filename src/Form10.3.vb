@@ -38,8 +38,8 @@ Partial Friend Class form10
             ' Val reads leading digits only. "12abc" gives 12, and "abc" gives 0, which is
             ' rejected below.
             Module1.gintDispCount = CInt(Val(VProfileAverageCountText.Text))
-            If Module1.gintDispCount = 0 Then
-                ' A zero or over-1000 count returns here before any control is disabled.
+            If Module1.gintDispCount <= 0 Then
+                ' A zero, negative or over-1000 count returns here before any control is disabled.
                 ' g_DemoFlag and lstartFlag then stay unchanged, so the run does not start.
                 MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(Module1.BASE + 4580)), MsgBoxStyle.Critical, Module1.MSG_TITLE)
                 Exit Sub
