@@ -36,6 +36,10 @@ Partial Friend Class Form9
 			If _cmbSelect_0.Text = "" And _cmbSelect_1.Text = "" Then
 			Else
 
+				If Not IsNumeric(Trim(frmConfScale.PointText.Text)) Or Not IsNumeric(Trim(frmConfScale.Min.Text)) Or Not IsNumeric(Trim(frmConfScale.Max.Text)) Then
+					MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3920), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MSG_TITLE)
+					Exit Sub
+				End If
 				If Device_Open() = False Then
 					MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
 					System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -55,7 +59,7 @@ Partial Friend Class Form9
 					frmConfScale.Cycle.Enabled = False
 					frmConfScale.PointText.Enabled = False
 					NextX = 0
-					' Non-numeric point text throws here. The shift is the point count less 2%, or
+					' The point text is checked as numeric before the device opens. The shift is the point count less 2%, or
 					' count minus one under 50 points. For 500 points, 2% is 10, so ShiftSize is
 					' 490; for 30 points, 0.6 is under 1, so ShiftSize is 29.
 					ArrySize = CInt(Trim(frmConfScale.PointText.Text))
@@ -287,6 +291,7 @@ Partial Friend Class Form9
 				End
 				Exit Sub
 			End If
+			Exit Sub
 		End If
 
 		g_iTimeCount = g_iTimeCount + 1
