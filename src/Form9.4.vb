@@ -500,19 +500,20 @@ rtn_Renamed:
             On Error Resume Next
 
             FileClose(1)
-            Csv_Rec_Counter = 0
             Csv_Counter = Csv_Counter + 1
 
-            ' Rotation happens once 65,529 records have gone into the current file. The counter is
-            ' already incremented, so a failure here leaves channel 1 closed and the next number
-            ' used up. On Error Resume Next stays active to the end of this function.
+            ' Rotation happens once 65,529 records have gone into the current file. On failure the
+            ' file number is put back and the record count is kept, so the next poll tries the
+            ' same rotation again. On Error Resume Next stays active to the end of this function.
             If SetRawData(fm9_PatCsv & VB6.Format(Csv_Counter, "_000") & ".csv") = False Then
                 MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4903)), MsgBoxStyle.Critical, MSG_TITLE)
                 Check_CSV_Record_Renamed = False
+                Csv_Counter = Csv_Counter - 1
                 Exit Function
             End If
 
-            ' The counter was reset to 0 above, so this always takes the Append branch and reopens
+            Csv_Rec_Counter = 0
+            ' The counter is reset to 0 here, so this always takes the Append branch and reopens
             ' the file that SetRawData just wrote its two header lines to.
             strCsvFileName = Open_CSV_Record()
 
@@ -539,21 +540,21 @@ rtn_Renamed:
 
         ' nn is minutes in the VB6 format string.
         strCsvDataRecord = VB6.Format(Now, "yyyy/mm/dd hh:nn:ss") & ","
-        ' The numbers are turned into text with the current culture's number format.
-        strCsvDataRecord = strCsvDataRecord & mdblRyusoku & ","
-        strCsvDataRecord = strCsvDataRecord & mdblRyuryo & ","
-        strCsvDataRecord = strCsvDataRecord & mdblRyuryoPer & ","
-        strCsvDataRecord = strCsvDataRecord & mdblPlusSekisan & ","
-        strCsvDataRecord = strCsvDataRecord & mdblMinusSekisan & ","
-        strCsvDataRecord = strCsvDataRecord & mdblAnalog1 & ","
-        strCsvDataRecord = strCsvDataRecord & mdblAnalog2 & ","
-        strCsvDataRecord = strCsvDataRecord & mdblNRyuryo & ","
-        strCsvDataRecord = strCsvDataRecord & mdblNRyuryoPer & ","
-        strCsvDataRecord = strCsvDataRecord & mdblPNRyoSeki & ","
-        strCsvDataRecord = strCsvDataRecord & mdblMNRyoSeki & ","
-        strCsvDataRecord = strCsvDataRecord & mdblSendTemp & ","
-        strCsvDataRecord = strCsvDataRecord & mdblRetTemp & ","
-        strCsvDataRecord = strCsvDataRecord & mdblTempSa & ","
+        ' The numbers are turned into text with the invariant culture's number format.
+        strCsvDataRecord = strCsvDataRecord & mdblRyusoku.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblRyuryo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblRyuryoPer.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblPlusSekisan.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblMinusSekisan.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblAnalog1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblAnalog2.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblNRyuryo.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblNRyuryoPer.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblPNRyoSeki.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblMNRyoSeki.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblSendTemp.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblRetTemp.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        strCsvDataRecord = strCsvDataRecord & mdblTempSa.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
         ' The status field is last and has no trailing comma, unlike the header row.
         strCsvDataRecord = strCsvDataRecord & "'" & mstrRASInfo
 
