@@ -115,6 +115,7 @@ Partial Friend Class Form9
         ' FreeSpace is returned as an Object holding the byte count. Option Strict Off lets it
         ' convert implicitly to ULong.
         DiskBytes = WmiDisk.Properties("FreeSpace").Value
+        WmiDisk.Dispose()
 
         Return DiskBytes
     End Function

@@ -3,6 +3,7 @@
 Namespace System.Management
 
 	Public Class ManagementObject
+		Implements IDisposable
 		Private ReadOnly free As ULong
 
 		Public Sub New(ByVal path As String)
@@ -14,6 +15,10 @@ Namespace System.Management
 				Return New PropertyData(free)
 			End Get
 		End Property
+
+		' The stand-in holds no WMI connection, so there is nothing to release.
+		Public Sub Dispose() Implements IDisposable.Dispose
+		End Sub
 	End Class
 
 	Public Class PropertyData
