@@ -146,13 +146,13 @@ Friend Class frmFlowSetting
             VProfileAverageCountText.Text = CStr(mintDispCount)
         End If
 
-        ' An index outside 0 to 2 selects the last item, sensor type 2 selects the third entry,
-        ' and anything else selects the first.
+        ' An index outside 0 to 2 selects the last item, a three-item list (sensor type 2 or
+        ' -1) selects the stored index, and anything else selects the first.
         If mintSource < 0 Or mintSource > 2 Then '0～2を超える場合
             Me.cmbSource.SelectedIndex = Me.cmbSource.Items.Count - 1
             mintSource = Me.cmbSource.Items.Count - 1
-        ElseIf k = 2 Then
-            Me.cmbSource.SelectedIndex = k
+        ElseIf k = 2 Or k = -1 Then
+            Me.cmbSource.SelectedIndex = mintSource
         Else
             Me.cmbSource.SelectedIndex = 0
         End If

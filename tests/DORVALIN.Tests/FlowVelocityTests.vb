@@ -130,6 +130,22 @@ Public Class FlowVelocityTests
 						Assert.Equal(Res(5004), f.C1Chart1.ChartArea.AxisY.Text)
 						Assert.Equal(0, gintDispMode)
 						Assert.Equal(5, gintDispCount)
+						' With a sensor of type 2 the list holds three sources; the one chosen is shown again on reopening.
+						SetHoldingWord(&H1A6, 2)
+						Try
+							Dialogs.Run(Sub() f.CmdGraphSet.PerformClick(), New Action(Of Form)(Sub(dlg)
+																								  CType(dlg, Global.DORVALIN.frmFlowSetting).cmbSource.SelectedIndex = 0
+																								  CType(dlg, Global.DORVALIN.frmFlowSetting).CmdSet.PerformClick()
+																							  End Sub))
+							Dim shown As Integer = -1
+							Dialogs.Run(Sub() f.CmdGraphSet.PerformClick(), New Action(Of Form)(Sub(dlg)
+																								  shown = CType(dlg, Global.DORVALIN.frmFlowSetting).cmbSource.SelectedIndex
+																								  dlg.Close()
+																							  End Sub))
+							Assert.Equal(0, shown)
+						Finally
+							SetHoldingWord(&H1A6, 0)
+						End Try
 					End Sub)
 	End Sub
 
