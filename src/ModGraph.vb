@@ -206,7 +206,7 @@ Module ModGraph
         Dim mxx As Double
         mix = Graph.ChartArea.AxisX.Min
         mxx = Graph.ChartArea.AxisX.Max
-        Median = (mxx - mix) / 2
+        Median = (mxx + mix) / 2
 
         ' Clearing first keeps exactly two points, so repeated calls redraw the line instead of
         ' adding to it.
