@@ -246,20 +246,20 @@ Module ModUSBProc
 				If SetteiOK_Flg <> 0 Then GoTo SetOKEXIT
 				
 				'USB IN/OUT設定
-				If Device_SetFlow() <> 0 Then Device_Open = False : Exit Function
+				If Device_SetFlow() <> 0 Then Device_Close() : Device_Open = False : Exit Function
 				
 				'データ形式設定(Parity,Bits,Stops)
-				If Device_SetLine() <> 0 Then Device_Open = False : Exit Function
+				If Device_SetLine() <> 0 Then Device_Close() : Device_Open = False : Exit Function
 				
 				'受信データ設定(boud)
-				If Device_BaudRate() <> 0 Then Device_Open = False : Exit Function
+				If Device_BaudRate() <> 0 Then Device_Close() : Device_Open = False : Exit Function
 				
 				'タイムアウトの設定
 				SI_STATUS = SI_SetTimeouts(Communication.W_Timeout, Communication.R_Timeout)
 				
 				
 				'フラグをクリアしたいが???
-				If Device_ReadCheck(0, 0, FlushFlg) <> 0 Then Device_Open = False : Exit Function
+				If Device_ReadCheck(0, 0, FlushFlg) <> 0 Then Device_Close() : Device_Open = False : Exit Function
 				
 SetOKEXIT: 
 				
@@ -271,6 +271,8 @@ SetOKEXIT:
 			ElseIf SI_STATUS = USB_Return_codes.SI_INVALID_PARAMETER Then 
 				
 				If ShowDeviceERR = True Then MsgBox("SI_Open : SI_INVALID_PARAMETER", 0, "Status : " & SI_STATUS)
+				Device_Open = False : Exit Function
+			Else
 				Device_Open = False : Exit Function
 				
 			End If
@@ -387,7 +389,7 @@ SetOKEXIT:
 		
 		'Retry回数を設定
 		If intFlag = 1 Then
-			intRetry = gintRetryNo
+			intRetry = 0
 		Else
 			intRetry = 0
 		End If
@@ -419,8 +421,8 @@ SetOKEXIT:
 		If gstrModbusErr = "" Then
 			gstrModbusErr = "[APPLICATION ERROR]"
 			Device_Close()
-			execProcess = False
 		End If
+		execProcess = False
 		
 	End Function
 	
@@ -471,9 +473,9 @@ SetOKEXIT:
 			
 			If ShowDeviceERR = True Then MsgBox("Device_Read : SI_INVALID_HANDLE", 0, "Status : " & SI_STATUS)
 			
-		ElseIf SI_STATUS = USB_Return_codes.SI_WRITE_TIMED_OUT Then 
+		ElseIf SI_STATUS = USB_Return_codes.SI_READ_TIMED_OUT Then 
 			
-			If ShowDeviceERR = True Then MsgBox("Device_Read : SI_WRITE_TIMED_OUT", 0, "Status : " & SI_STATUS)
+			If ShowDeviceERR = True Then MsgBox("Device_Read : SI_READ_TIMED_OUT", 0, "Status : " & SI_STATUS)
 			
 		ElseIf SI_STATUS = USB_Return_codes.SI_IO_PENDING Then 
 			
@@ -715,6 +717,8 @@ The_End:
 		'一回目のRetry
 		For i = 0 To 5
 			
+			Device_Open()
+			
 			retVal = readFixProcess
 			
 			Sleep(1000)
@@ -734,6 +738,8 @@ The_End:
 				retryNo = 0
 				
 				For i = 0 To 5
+					
+					Device_Open()
 					
 					retVal = readFixProcess
 					
