@@ -657,7 +657,7 @@ Module ModUnitProc
     Public Function SubTemp() As String
         '温度単位
         If UNIT_FLAG = 0 Then
-            Select Case gintEnergyUnit
+            Select Case gintTempUnit
                 Case 0
                     Return "℃"
                 Case 1
@@ -666,7 +666,7 @@ Module ModUnitProc
                     Return "℃"
             End Select
         Else
-            Select Case gintEnergyUnit
+            Select Case gintTempUnit
                 Case 0
                     Return "F"
                 Case 1
@@ -1197,6 +1197,7 @@ Module ModUnitProc
         blnRet = Device_Open()
         If blnRet = False Then
             getMeasMethod = 0
+            Exit Function
         End If
 
         '送信メッセージ長の設定
