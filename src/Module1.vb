@@ -424,7 +424,7 @@ Module Module1
 	' 各フォームのコントロール状態遷移
 	'/////////////////////////////////////////////////////////////////////
 	Public Sub modifyStateButtonCtrl(ByRef frmObj As Form, ByVal intFlag As Short)
-		' intFlag 0 starts communication. It greys the controls on frmObj and its other MDI
+		' intFlag 0 starts communication. It greys the controls on frmObj and the other MDI
 		' children, removes the close item, disables CmdEnd and sets gblnUnderComm. Any other
 		' value reverses each of these steps and then calls Device_Close, so the two calls are
 		' meant to come in pairs.
@@ -452,7 +452,7 @@ Module Module1
 			If Not frmObj.Name = "MDIForm1" Then
 				' The form itself and MDIForm1 are skipped here, since they are handled above and
 				' separately.
-				For Each subFrmObj In frmObj.MdiChildren
+				For Each subFrmObj In MDIForm1.MdiChildren
 					If Not subFrmObj.Name = "MDIForm1" And Not subFrmObj.Name = frmObj.Name Then
 						String_work = subFrmObj.Name
 						changeStateControls(String_work, subFrmObj.Controls, intFlag)
@@ -476,7 +476,7 @@ Module Module1
 
 			' 表示中のフォームの中にフォームを表示しない
 			If Not frmObj.Name = "MDIForm1" Then
-				For Each subFrmObj In frmObj.MdiChildren
+				For Each subFrmObj In MDIForm1.MdiChildren
 					If Not subFrmObj.Name = "MDIForm1" And Not subFrmObj.Name = frmObj.Name Then
 						String_work = subFrmObj.Name
 						changeStateControls(String_work, subFrmObj.Controls, intFlag)
