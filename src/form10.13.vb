@@ -20,8 +20,8 @@ Partial Friend Class form10
 	
 	Private Sub VProfileSaveButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles VProfileSaveButton.Click
 		
-        ' Any runtime error in this handler jumps to the label below, which only restores the
-        ' cursor and shows no message.
+        ' Any runtime error in this handler jumps to the label below, which restores the
+        ' cursor and shows the data saving error message.
         On Error GoTo evProfileSaveButton_ClickErr
         ' Only a count of exactly 1 counts as a ready trace; any other value refuses the save.
         If intDataTraceCountOK <> 1 Then
@@ -80,6 +80,7 @@ Partial Friend Class form10
 
 evProfileSaveButton_ClickErr:
         Cursor.Current = Cursors.Default
+        MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4903)), MsgBoxStyle.Critical, MSG_TITLE) '"Error with data saving"
 
     End Sub
 End Class
