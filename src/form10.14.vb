@@ -115,8 +115,8 @@ Partial Friend Class form10
 		
 		If intDataTraceCountOK <> 0 Then
 			' The marker row puts 1 under the start and end channel numbers in both halves and 0
-			' elsewhere, in the same order as the header for each gsIntegral value.
-			If gsIntegral = 0 Then
+			' elsewhere, in the same order as the header for each sensor mode.
+			If lngSensorMode = 0 Then
 				For lcnt2 = CInt(lfullchannelNo / 2) To 1 Step -1
 					If lcnt2 = glStartChannel Then
 						Temp = Temp & "1" & ","
@@ -147,7 +147,7 @@ Partial Friend Class form10
 					End If
 				Next lcnt2
 
-			ElseIf gsIntegral = 1 Then
+			ElseIf lngSensorMode = 1 Then
 				For lcnt2 = 1 To CInt(lfullchannelNo / 2)
 					If lcnt2 = glStartChannel Then
 						Temp = Temp & "1" & ","
@@ -176,7 +176,7 @@ Partial Friend Class form10
 					End If
 				Next lcnt2
 
-			ElseIf gsIntegral = 2 Then
+			ElseIf lngSensorMode = 2 Then
 				For lcnt2 = 1 To CInt(lfullchannelNo / 2)
 					If lcnt2 = glStartChannel Then
 						Temp = Temp & "1" & ","
@@ -237,6 +237,7 @@ Partial Friend Class form10
 		' the loops.
 		System.Windows.Forms.Application.DoEvents()
 			
+		ReDim SortData_Dop(0)
 		'[원본 데이터]
 		If intDataTraceCountOK <> 0 Then
 			For n = 0 To 65532
@@ -247,6 +248,7 @@ Partial Friend Class form10
 					' year ends roll over. Hour 24 itself is left as is.
 					If tmphour > 24 Then
 						tmphour = tmphour - 24
+						gTdateBack(n).wHour = tmphour
 						
 						tmpdate = DateSerial(gTdateBack(n).wYear, gTdateBack(n).wMonth, gTdateBack(n).wDay)
 						start_year = CInt(tmpdate.ToOADate)
