@@ -96,27 +96,27 @@ Partial Friend Class form10
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 0) / 12)), VB6.Format((dblWallTop * 0) / 12, "###0.00")) '0
 					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 1) / 12) - ((argChDistance * (lngMaxNum - 1) * 0) / 12)) / 2)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 1) / 12)), VB6.Format((dblWallTop * 1) / 12, "###0.00")) '1.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 2) / 12) - ((argChDistance * (lngMaxNum - 2) * 1) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 1) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 2) / 12) - ((argChDistance * (lngMaxNum - 1) * 1) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 1) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 2) / 12)), VB6.Format((dblWallTop * 2) / 12, "###0.00")) '2.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 3) / 12) - ((argChDistance * (lngMaxNum - 2) * 2) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 2) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 3) / 12) - ((argChDistance * (lngMaxNum - 1) * 2) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 2) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 3) / 12)), VB6.Format((dblWallTop * 3) / 12, "###0.00")) '3.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 4) / 12) - ((argChDistance * (lngMaxNum - 2) * 3) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 3) / 12)), " ") 
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 4) / 12) - ((argChDistance * (lngMaxNum - 1) * 3) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 3) / 12)), " ") 
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 4) / 12)), VB6.Format((dblWallTop * 4) / 12, "###0.00")) '4.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 5) / 12) - ((argChDistance * (lngMaxNum - 2) * 4) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 4) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 5) / 12) - ((argChDistance * (lngMaxNum - 1) * 4) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 4) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 5) / 12)), VB6.Format((dblWallTop * 5) / 12, "###0.00")) '5.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 6) / 12) - ((argChDistance * (lngMaxNum - 2) * 5) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 5) / 12)), " ") 
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 6) / 12) - ((argChDistance * (lngMaxNum - 1) * 5) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 5) / 12)), " ") 
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 6) / 12)), VB6.Format((dblWallTop * 6) / 12, "###0.00")) '6.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 7) / 12) - ((argChDistance * (lngMaxNum - 2) * 6) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 6) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 7) / 12) - ((argChDistance * (lngMaxNum - 1) * 6) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 6) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 7) / 12)), VB6.Format((dblWallTop * 7) / 12, "###0.00")) '7.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 8) / 12) - ((argChDistance * (lngMaxNum - 2) * 7) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 7) / 12)), " ") 
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 8) / 12) - ((argChDistance * (lngMaxNum - 1) * 7) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 7) / 12)), " ") 
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 8) / 12)), VB6.Format((dblWallTop * 8) / 12, "###0.00")) '8.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 9) / 12) - ((argChDistance * (lngMaxNum - 2) * 8) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 8) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 9) / 12) - ((argChDistance * (lngMaxNum - 1) * 8) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 8) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 9) / 12)), VB6.Format((dblWallTop * 9) / 12, "###0.00")) '9.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 10) / 12) - ((argChDistance * (lngMaxNum - 2) * 9) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 9) / 12)), " ") 
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 10) / 12) - ((argChDistance * (lngMaxNum - 1) * 9) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 9) / 12)), " ") 
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 10) / 12)), VB6.Format((dblWallTop * 10) / 12, "###0.00")) '10.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 11) / 12) - ((argChDistance * (lngMaxNum - 2) * 10) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 10) / 12)), " ")
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 11) / 12) - ((argChDistance * (lngMaxNum - 1) * 10) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 10) / 12)), " ")
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 11) / 12)), VB6.Format((dblWallTop * 11) / 12, "###0.00")) '11.0
-					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 2) * 12) / 12) - ((argChDistance * (lngMaxNum - 2) * 11) / 12)) / 2) + ((argChDistance * (lngMaxNum - 2) * 11) / 12)), " ") 
+					.ValueLabels.Add((((((argChDistance * (lngMaxNum - 1) * 12) / 12) - ((argChDistance * (lngMaxNum - 1) * 11) / 12)) / 2) + ((argChDistance * (lngMaxNum - 1) * 11) / 12)), " ") 
 					.ValueLabels.Add(((((argChDistance * (lngMaxNum - 1)) * 12) / 12)), VB6.Format((dblWallTop * 12) / 12, "###0.00")) '12.0
 				Else
 					'Addtive 2005.4.7
