@@ -4,6 +4,9 @@ Imports C1.Win.C1Chart
 Partial Friend Class form10
 	Inherits System.Windows.Forms.Form
 
+	' True once gintDataTraceCount has wrapped during the current run, so the ring is already full.
+	Private mblnTraceWrapped As Boolean
+
 	Private Sub dispGraph1()
 
 		' Bounds are 0 to 256, so 2 * intlChanndelNo, and 2 * glChannelNo for the offset step,
@@ -139,6 +142,7 @@ Partial Friend Class form10
 		' A zero year means no start time has been set yet, so the first stored frame sets it.
 		If gfStartTime.wYear = 0 Then
 			gfStartTime = Tdate
+			mblnTraceWrapped = False
 		End If
 		If gintDispMode = 0 Then  '通常モード
 			' This selects a ring slot. For example, with gintDispCount 10 and trace count 23, the
@@ -159,7 +163,7 @@ Partial Friend Class form10
 			End If
 			' Until the ring is full, divide by the number of frames stored so far: count 0 gives
 			' 1, count 4 gives 5. After that, divide by gintDispCount.
-			If (gintDataTraceCount < gintDispCount) Then
+			If (gintDataTraceCount < gintDispCount) And Not mblnTraceWrapped Then
 				intChanndelNo = gintDataTraceCount + 1
 			Else
 				intChanndelNo = gintDispCount
@@ -317,6 +321,7 @@ Partial Friend Class form10
 		' slots.
 		If gintDataTraceCount > 65532 Then
 			gintDataTraceCount = 0
+			mblnTraceWrapped = True
 		End If
 	End Sub
 End Class
