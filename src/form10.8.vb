@@ -271,9 +271,10 @@ Partial Friend Class form10
         End If
 
         Exit Sub
-' The error path only restores the cursor and shows no message.
+' The error path restores the cursor and shows the load failure message.
 cmdDemo_Click_Error:
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4902)), MsgBoxStyle.Critical, MSG_TITLE)
 
     End Sub
 
@@ -364,7 +365,7 @@ cmdDemo_Click_Error:
             SetParameter.Enabled = True
             ReadParameter.Enabled = True
             SaveParameter.Enabled = True
-            VProfileSaveButton.Enabled = True
+            VProfileSaveButton.Enabled = (chkDemo_Sel.CheckState <> System.Windows.Forms.CheckState.Checked)
             CmdGraphSet.Enabled = True
             ReadInfButton.Enabled = True
             SaveInfButton.Enabled = True
