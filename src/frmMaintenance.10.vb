@@ -33,9 +33,11 @@ Partial Friend Class frmMaintenance
         'PFCユニットオープン
         If Device_Open() = False Then
             MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950)), MsgBoxStyle.OkOnly)
-            Call modifyStateButtonCtrl(Me, 1)
-            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-            MDIForm1.StatusBar1.Items.Item(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950))
+            If mblnWriteFlag = False Then
+                Call modifyStateButtonCtrl(Me, 1)
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                StatusBar2.Items.Item(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950))
+            End If
             Exit Sub
         End If
 
@@ -396,6 +398,9 @@ Partial Friend Class frmMaintenance
 
                             Exit Sub
                         End If
+                    Else
+                        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                        MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 850)) & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3940)), MsgBoxStyle.Critical, MSG_TITLE)
                     End If
                 Else
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -412,6 +417,7 @@ Partial Friend Class frmMaintenance
             End If
         Else
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 850)) & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3940)), MsgBoxStyle.Critical, MSG_TITLE)
             Call modifyStateButtonCtrl(Me, 1)
             Exit Sub
         End If
