@@ -30,9 +30,10 @@ Partial Friend Class frmMaintenance
         For ii = 0 To 254 Step 1
             If gTdateBack(ii).wYear <> 0 Then
                 kk = gTdateBack(ii).wHour
+                dt = DateSerial(gTdateBack(ii).wYear, gTdateBack(ii).wMonth, gTdateBack(ii).wDay)
                 ' An hour above 24 is wrapped into the next day. For example, hour 26 is written
                 ' as 02, and DateAdd moves the date forward one day, across month or year ends.
-                ' The new date is stored back into the slot, but wHour keeps its original value.
+                ' The new date is only written to the file; the slot keeps its original values.
                 If kk > 24 Then
                     kk = kk - 24
                     dt = DateSerial(gTdateBack(ii).wYear, gTdateBack(ii).wMonth, gTdateBack(ii).wDay)
@@ -41,13 +42,10 @@ Partial Friend Class frmMaintenance
                     xd = dt.ToOADate()
                     dt = DateAdd(DateInterval.Day, 1, System.DateTime.FromOADate(xd))
                     yd = dt.ToOADate()
-                    gTdateBack(ii).wYear = DatePart(DateInterval.Year, System.DateTime.FromOADate(yd))
-                    gTdateBack(ii).wMonth = DatePart(DateInterval.Month, System.DateTime.FromOADate(yd))
-                    gTdateBack(ii).wDay = DatePart(DateInterval.Day, System.DateTime.FromOADate(yd))
                 End If
-                strPrtData = strPrtData & "," & CStr(gTdateBack(ii).wYear) & "/"
-                strPrtData = strPrtData & VB6.Format(gTdateBack(ii).wMonth, "00") & "/"
-                strPrtData = strPrtData & VB6.Format(gTdateBack(ii).wDay, "00") & " "
+                strPrtData = strPrtData & "," & CStr(dt.Year) & "/"
+                strPrtData = strPrtData & VB6.Format(dt.Month, "00") & "/"
+                strPrtData = strPrtData & VB6.Format(dt.Day, "00") & " "
                 ' kk is printed rather than wHour so the wrapped hour is the one shown.
                 strPrtData = strPrtData & VB6.Format(kk, "00") & ":"
                 strPrtData = strPrtData & VB6.Format(gTdateBack(ii).wMinute, "00") & ":"
