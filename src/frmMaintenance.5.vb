@@ -288,9 +288,8 @@ Partial Friend Class frmMaintenance
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 		
 		StatusBar2.Items(0).Text = Now() & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4029)) & " " & gstrModbusErr
-		' Saving is unlocked whenever this line is reached. Only the two Device_Open exits, or an
-		' exception, skip it.
-		gReadChk_F_1 = 1
+		' Saving is unlocked only when both replies were acknowledged.
+		If bRetacknak = True Then gReadChk_F_1 = 1
     End Sub
 
     'Form11のデータを返す
@@ -361,9 +360,10 @@ Partial Friend Class frmMaintenance
         Call SetInfData(gStrDataFile)
 
 ' Reached on normal completion too, and by any runtime error, including a failed file open or
-' write in SetInfData. Either way only the cursor is reset.
+' write in SetInfData. The cursor is reset, and a runtime error is reported to the user.
 SaveInfButton_Click_Error:
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, MSG_TITLE)
     End Sub
 
 
@@ -376,6 +376,7 @@ SaveInfButton_Click_Error:
 
         '書込みモード
         FileOpen(FileNumber, strFileName, OpenMode.Output)
+        Try
 
         '製品型式
         sData = "[" & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 2000)) & "]"
@@ -393,7 +394,9 @@ SaveInfButton_Click_Error:
             PrintLine(FileNumber, sData)
         Next i
 
+        Finally
         FileClose(FileNumber)
+        End Try
 
     End Sub
 
