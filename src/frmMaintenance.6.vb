@@ -62,12 +62,14 @@ Partial Friend Class frmMaintenance
         If Device_Open() = False Then
             MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(Module1.BASE + 3950)), MsgBoxStyle.OkOnly)
 
-            '★★ボタンコントロール使用可能★★
-            Call modifyStateButtonCtrl(Me, 1)
+            If mblnWriteFlag = False Then
+                '★★ボタンコントロール使用可能★★
+                Call modifyStateButtonCtrl(Me, 1)
 
-            ' 処理中のカーソルをもとに戻す
+                ' 処理中のカーソルをもとに戻す
 
-            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            End If
 
             ' ステータスバー表示設定
             MDIForm1.StatusBar1.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & CStr(Module1.BASE + 3950))
@@ -248,14 +250,12 @@ Partial Friend Class frmMaintenance
         iRtn = execProcess(byteSend, siSndLen, byteRecive, siRcvLen, 0)
 
         If (iRtn) Then
+            '値取得
+            iDataShort = ByteToInt16(byteRecive(3), byteRecive(4))
             If MeasureMethodCheck.CheckState = CheckState.Checked Then
-                '値取得
-                iDataShort = ByteToInt16(byteRecive(3), byteRecive(4))
                 MeasureMethodCombo.SelectedIndex = CShort(iDataShort)
             End If
-            ' Set_SyusyuSyubetu is called on every successful reply, but iDataShort holds this
-            ' reply's value only when MeasureMethodCheck is checked; otherwise it keeps whatever
-            ' the previous block left in it.
+            ' Set_SyusyuSyubetu is called on every successful reply, with this reply's value.
             Call Set_SyusyuSyubetu(iDataShort)
         End If
 
@@ -347,9 +347,9 @@ Partial Friend Class frmMaintenance
         ReDim byteRecive(siRcvLen)
 
 
-        ' On this path no return value is assigned, so the function returns 0 while a failed
-        ' request returns 3; callers cannot treat both failures the same way.
+        ' On this path the function returns 3, the same value as a failed request.
         If Device_Open() = False Then
+            Read_Houshiki = 3
             MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(Module1.BASE + 3950)), MsgBoxStyle.Critical)
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             ' ステータスバー表示設定
