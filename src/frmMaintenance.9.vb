@@ -180,11 +180,19 @@ Partial Friend Class frmMaintenance
             ReDim abytData(1)
 
             ' Non-numeric text throws InvalidCastException here. Values outside -32768 to 32767
-            ' throw OverflowException at CShort. Neither is caught in this method.
-            wData = CInt(Trim(txtIOutCheck.Text))
-            ' abytData has two elements. Bytes 4 and 5 take them in the order Int16ToByte fills
-            ' them.
-            Int16ToByte(CShort(wData), abytData) '#4071
+            ' throw OverflowException at CShort. Either one ends the method with the state restored.
+            Try
+                wData = CInt(Trim(txtIOutCheck.Text))
+                ' abytData has two elements. Bytes 4 and 5 take them in the order Int16ToByte fills
+                ' them.
+                Int16ToByte(CShort(wData), abytData) '#4071
+            Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
+                modifyStateButtonCtrl(Me, 1)
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                Exit Sub
+            End Try
 
             abytSendMessage(4) = abytData(0)
             abytSendMessage(5) = abytData(1)
@@ -285,8 +293,16 @@ Partial Friend Class frmMaintenance
                         ReDim abytData(1)
 
                         ' From here on wData holds the test data value, not the test-mode index.
-                        wData = CInt(Trim(txtTestData.Text)) '#4071
-                        Int16ToByte(CShort(wData), abytData) '#4071
+                        Try
+                            wData = CInt(Trim(txtTestData.Text)) '#4071
+                            Int16ToByte(CShort(wData), abytData) '#4071
+                        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
+                            modifyStateButtonCtrl(Me, 1)
+                            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                            Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                            Exit Sub
+                        End Try
 
                         abytSendMessage(4) = abytData(0)
                         abytSendMessage(5) = abytData(1)
@@ -337,8 +353,16 @@ Partial Friend Class frmMaintenance
                         abytSendMessage(3) = 208 '#4072
                         ReDim abytData(1)
 
-                        wData = CInt(Trim(txtTrac.Text)) '#4071
-                        Int16ToByte(CShort(wData), abytData) '#4071
+                        Try
+                            wData = CInt(Trim(txtTrac.Text)) '#4071
+                            Int16ToByte(CShort(wData), abytData) '#4071
+                        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
+                            modifyStateButtonCtrl(Me, 1)
+                            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                            Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                            Exit Sub
+                        End Try
 
                         abytSendMessage(4) = abytData(0)
                         abytSendMessage(5) = abytData(1)
