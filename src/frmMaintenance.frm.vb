@@ -199,7 +199,7 @@ Partial Friend Class frmMaintenance
 
     ''' <summary>
     ''' Enables the window time, AGC and trigger inputs only under their check-plus-Manual rule.
-    ''' SaturateLevelInput is enabled with no condition.
+    ''' SaturateLevelInput and ReceiveBalanceInput are enabled only when their check is on.
     ''' </summary>
     Public Sub Text_Box_Enable()
         If WindowTimeCheck.CheckState = System.Windows.Forms.CheckState.Checked And WindowTimeCtlManualOption.Checked Then
@@ -210,7 +210,12 @@ Partial Friend Class frmMaintenance
             AgcForwardInput.Enabled = True
             AgcReverseInput.Enabled = True
         End If
-        SaturateLevelInput.Enabled = True
+        If SaturateLevelCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
+            SaturateLevelInput.Enabled = True
+        End If
+        If ReceiveBalanceCheck.CheckState = System.Windows.Forms.CheckState.Checked Then
+            ReceiveBalanceInput.Enabled = True
+        End If
         If TriggerLevelCheck.CheckState = System.Windows.Forms.CheckState.Checked And TriggerLevelCtlManualOption.Checked Then
             TriggerLevelInput.Enabled = True
         End If
@@ -326,9 +331,10 @@ Partial Friend Class frmMaintenance
         If Device_Open() = False Then
             MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950)), MsgBoxStyle.Critical)
             StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950))
-            ' This stop only sets the stop flag and resets buttons. It does not leave this
-            ' handler, and execution goes on to the request below.
+            ' This stop sets the stop flag and resets buttons, then the handler skips the
+            ' request below and goes straight to restoring the screen.
             Call ProfileStopButton_Click(ProfileStopButton, New System.EventArgs())
+            GoTo ProfileStartButton_Click_Restore
         End If
 
         ' 測定方法
@@ -386,6 +392,7 @@ Partial Friend Class frmMaintenance
             End If
         End If
 
+ProfileStartButton_Click_Restore:
         mblnCollectionFlag = False
         gblnMeasProcessFlag = False
         lstartFlag = 0
@@ -426,8 +433,8 @@ Partial Friend Class frmMaintenance
     End Sub
 
     Private Sub ProfileSaveButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ProfileSaveButton.Click
-        ' Any error in the save path jumps to the label, which puts the cursor back and exits with
-        ' no message. The normal path also falls through to the same label.
+        ' Any error in the save path jumps to the label, which puts the cursor back, shows the
+        ' error message if there was one, and exits. The normal path also falls through to the same label.
         On Error GoTo ProfileSaveButton_Click_Error
 
         ' Saving is allowed only when intDataTraceCountOK is exactly 1. Every start resets it to
@@ -482,6 +489,9 @@ Partial Friend Class frmMaintenance
 
 ProfileSaveButton_Click_Error:
         Cursor.Current = Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical, MSG_TITLE)
+        End If
         Exit Sub
     End Sub
 
