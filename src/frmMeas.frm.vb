@@ -119,7 +119,7 @@ Partial Friend Class form10
 			End If
 
 			'自動更新間隔が1未満もしくは60sec以上の場合
-			If CInt(Me.DispCycleText.Text) < 1 Or CInt(Me.DispCycleText.Text) > 60 Then
+			If Not IsNumeric(Me.DispCycleText.Text) OrElse CInt(Me.DispCycleText.Text) < 1 OrElse CInt(Me.DispCycleText.Text) > 60 Then
 				strWK = My.Resources.ResourceManager.GetString("str" & BASE + 4480) & vbCrLf
 				strWK = strWK & "(1sec - 60sec)"
 				MsgBox(strWK, MsgBoxStyle.Critical, MSG_TITLE)
