@@ -138,7 +138,7 @@ Partial Class frmSiteSetting
         ' DataGridView2. For example, site 20 is row 3 of DataGridView2.
         If Now_SiteNum > 0 And Now_SiteNum <= 16 Then
             txtSiteName.Text = DataGridView1.Item(1, Now_SiteNum - 1).Value
-        Else
+        ElseIf Now_SiteNum > 16 And Now_SiteNum <= 32 Then
             txtSiteName.Text = DataGridView2.Item(1, Now_SiteNum - 17).Value
         End If
         txtSiteNum.Text = txtSiteName.Text
@@ -410,13 +410,14 @@ Partial Class frmSiteSetting
         Dim ret As Boolean
         Dim bdataRect(1) As Byte
         Dim x As Integer
-        ' The result is already True here and is not changed on any path, including the jumps to
+        ' The result is True here and becomes False if the device fails to open or on a jump to
         ' ErrorP.
         Get_SiteNameList = True
 
         If Device_Open() = False Then
             MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3950)), vbCritical)
             modifyStateButtonCtrl(Me, 1)
+            Get_SiteNameList = False
             Exit Function
         End If
 
@@ -439,7 +440,7 @@ Partial Class frmSiteSetting
                                     If RetVal = &HFFFD Then
                                         If ModFullRead.Read_One(bdataRect, &H3, &H10, &H0, &H5, &HA) = True Then
                                             gtSiteSettingFull(i - 1).Site_Name_Now.sData = Chr(bdataRect(3)) & Chr(bdataRect(4)) & Chr(bdataRect(5)) & Chr(bdataRect(6)) & Chr(bdataRect(7)) & Chr(bdataRect(8)) & Chr(bdataRect(9)) & Chr(bdataRect(10)) & Chr(bdataRect(11)) & Chr(bdataRect(12))
-                                        Else : gtSiteSetting.Site_Name_Now.sData = ""
+                                        Else : gtSiteSettingFull(i - 1).Site_Name_Now.sData = ""
                                         End If
                                         Exit For
                                     End If
@@ -470,5 +471,6 @@ Partial Class frmSiteSetting
         Next
         Exit Function
 ErrorP:
+        Get_SiteNameList = False
     End Function
 End Class

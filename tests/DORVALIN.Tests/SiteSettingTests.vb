@@ -77,6 +77,14 @@ Public Class SiteSettingTests
 				   Assert.Equal("PUMP_A    ", f.txtSiteName.Text)
 				   Assert.True(f.Option1.Checked)
 				   Assert.Equal(1, HoldingWord(&H3A6))
+				   ' A meter with no active site (0x03A6 = 0) still lists its names.
+				   SetHoldingWord(&H3A6, 0)
+				   Try
+					   ReadList(f)
+					   Assert.Equal("TANK_2    ", NameCell(f, 2))
+				   Finally
+					   SetHoldingWord(&H3A6, 1)
+				   End Try
 				   Close()
 			   End Sub)
 	End Sub
