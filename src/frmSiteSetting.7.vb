@@ -283,6 +283,7 @@ ExitHere:
                                     If Not Set_SiteNAME(G_Site_Num, My.Resources.ResourceManager.GetString("str" & CStr(BASE + 7525)) & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 7571))) Then
                                         GoTo St_Cancel
                                     End If
+                                    Change_SiteName = True
                                     Exit For
                                 Else
                                     Sleep(1000)
