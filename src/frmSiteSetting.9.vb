@@ -153,10 +153,9 @@ Partial Friend Class frmSiteSetting
             Cmd(6) = 2
             ReDim bArray(1)
             'データ
-            Sdat = Fix(CShort(Trim(TRANS_FREQUENCYText.Text)))
-            ' CShort rounds .5 to the nearest even number, so "12.5" gives 12 and "13.5" gives 14,
-            ' and Fix then changes nothing. Text that is not a number, or is outside -32768 to
-            ' 32767, throws before anything is sent.
+            Sdat = Fix(CDbl(Trim(TRANS_FREQUENCYText.Text)))
+            ' Fix drops any fraction, so "12.5" and "12.7" both give 12. Text that is not a
+            ' number, or is outside -32768 to 32767, throws before anything is sent.
             Int16ToByte(CShort(Sdat), bArray)
             Cmd(7) = bArray(0)
             Cmd(8) = bArray(1)
