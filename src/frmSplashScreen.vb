@@ -279,6 +279,7 @@ Friend Class frmSplashScreen
                     'ﾃﾞﾊﾞｲｽのオープン失敗
                     strLang = My.Resources.ResourceManager.GetString("str" & BASE + 7553)
                     f1 = MsgBox(strLang, MsgBoxStyle.Information, MSG_TITLE)
+                    Device_Close()
                     GoTo aaa
 
                 End If
