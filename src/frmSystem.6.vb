@@ -87,7 +87,8 @@ Partial Friend Class frmSystem
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
                 Call MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4008)), MsgBoxStyle.Information)
             Else
-
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Call MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3940)), MsgBoxStyle.Critical, MSG_TITLE) 'デバイスコマンドエラー
             End If
 
             grpTime.Enabled = True
@@ -95,7 +96,7 @@ Partial Friend Class frmSystem
             Frame5.Enabled = True
             Frame6.Enabled = True
             Call modifyStateButtonCtrl(Me, 1)
-            StatusBar2.Items(0).Text = CStr(Now) & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4008)) '初期化モード移行完了
+            StatusBar2.Items(0).Text = CStr(Now) & " " & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4008)) & " " & gstrModbusErr '初期化モード移行完了
         End If
     End Sub
 	
@@ -507,6 +508,8 @@ Partial Friend Class frmSystem
 						End If
 
 					Else
+						System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+						Call MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 850)) & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3940)), MsgBoxStyle.Critical, MSG_TITLE) 'デバイスコマンドエラー
 					End If
 				Else
 					System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -518,8 +521,8 @@ Partial Friend Class frmSystem
 				Call MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 7560)), MsgBoxStyle.Critical, MSG_TITLE) 'テストモードに移行できません。
 			End If
 		Else
-			' A failed first read restores only the cursor and shows no message.
 			System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+			Call MsgBox(My.Resources.ResourceManager.GetString("str" & CStr(BASE + 850)) & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3940)), MsgBoxStyle.Critical, MSG_TITLE) 'デバイスコマンドエラー
 		End If
 
 		' Reached on every path except Cancel and an open failure, so the controls are always
