@@ -85,8 +85,8 @@ Friend Class frmTimeSet
 		txmsg(5) = 3 '3
 		txmsg(6) = 6 '6
 		' The year is sent as two bytes by digit pairs, e.g. "2024" sends 20 then 24.
-		txmsg(7) = CByte(Mid(txtTimeYear.Text, 1, 2))   '年の上2けた
-		txmsg(8) = CByte(Mid(txtTimeYear.Text, 3, 2))   '年の下2けた
+		txmsg(7) = CByte(CInt(txtTimeYear.Text) \ 100)   '年の上2けた
+		txmsg(8) = CByte(CInt(txtTimeYear.Text) Mod 100)   '年の下2けた
 		txmsg(9) = CByte(txtTimeMonth.Text) '月
 		txmsg(10) = CByte(txtTimeDay.Text) '日
 		txmsg(11) = CByte(txtTimeHour.Text) '時
