@@ -161,10 +161,10 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				' CShort rounds to nearest with ties to even, so "12.5" gives 12, "13.5" gives 14
-				' and "-2.7" gives -3. Text that is not numeric raises InvalidCastException, and
-				' text outside -32768 to 32767 raises OverflowException.
-				lngRegValue = Fix(CShort(Trim(WedgeVelInput.Text)))
+				' Fix drops any fraction, so "12.5" and "12.7" give 12 and "-2.7" gives -2. Text
+				' that is not numeric raises InvalidCastException, and a value outside -32768 to
+				' 32767 raises OverflowException at Int16ToByte.
+				lngRegValue = Fix(CDbl(Trim(WedgeVelInput.Text)))
 				' Int16ToByte fills the two bytes of DATA_BUFF, which are copied as they stand
 				' into indices 7 and 8.
 				Int16ToByte(lngRegValue, DATA_BUFF)
@@ -281,9 +281,9 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				' Same CShort rounding and exceptions as the wedge speed value. Blank text is
+				' Same Fix and exceptions as the wedge speed value. Blank text is
 				' excluded by the condition, so it never reaches this conversion.
-				lngRegValue = Fix(CShort(Trim(PipeVelInput.Text)))
+				lngRegValue = Fix(CDbl(Trim(PipeVelInput.Text)))
 				Call Int16ToByte(lngRegValue, DATA_BUFF)
 				sCommBuff(7) = DATA_BUFF(0)
 				sCommBuff(8) = DATA_BUFF(1)
@@ -397,8 +397,8 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				' Same CShort rounding rule as the other integer values: "7.5" gives 8.
-				lngRegValue = Fix(CShort(Trim(LiningVelInput.Text)))
+				' Same Fix rule as the other integer values: "7.5" gives 7.
+				lngRegValue = Fix(CDbl(Trim(LiningVelInput.Text)))
 				Call Int16ToByte(lngRegValue, DATA_BUFF)
 				sCommBuff(7) = DATA_BUFF(0)
 				sCommBuff(8) = DATA_BUFF(1)
@@ -506,8 +506,8 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				' Integer conversion with ties to even: "20.5" gives 20.
-				lngRegValue = Fix(CShort(Trim(FldVelInput.Text)))
+				' Fix drops the fraction: "20.5" gives 20.
+				lngRegValue = Fix(CDbl(Trim(FldVelInput.Text)))
 				Call Int16ToByte(lngRegValue, DATA_BUFF)
 				sCommBuff(7) = DATA_BUFF(0)
 				sCommBuff(8) = DATA_BUFF(1)
@@ -1110,8 +1110,8 @@ Partial Friend Class form10
 			sCommBuff(5) = 1
 			sCommBuff(6) = 2
 			ReDim DATA_BUFF(1)
-			' CShort rounding with ties to even: "0.5" gives 0 and "1.5" gives 2.
-			lngRegValue = Fix(CShort(Trim(RepeatPRFInput.Text)))
+			' Fix drops the fraction: "0.5" gives 0 and "1.5" gives 1.
+			lngRegValue = Fix(CDbl(Trim(RepeatPRFInput.Text)))
 			Call Int16ToByte(lngRegValue, DATA_BUFF)
 			sCommBuff(7) = DATA_BUFF(0)
 			sCommBuff(8) = DATA_BUFF(1)
@@ -1429,9 +1429,9 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				' CShort rounds "3.5" to 4 and "2.5" to 2. Text outside -32768 to 32767 raises
+				' Fix drops the fraction: "3.5" gives 3. A value outside -32768 to 32767 raises
 				' OverflowException.
-				lngRegValue = Fix(CShort(Trim(SgainInput.Text)))
+				lngRegValue = Fix(CDbl(Trim(SgainInput.Text)))
 				Call Int16ToByte(lngRegValue, DATA_BUFF)
 				sCommBuff(7) = DATA_BUFF(0)
 				sCommBuff(8) = DATA_BUFF(1)
@@ -1479,7 +1479,7 @@ Partial Friend Class form10
 				sCommBuff(5) = 1
 				sCommBuff(6) = 2
 				ReDim DATA_BUFF(1)
-				lngRegValue = Fix(CShort(Trim(EgainInput.Text)))
+				lngRegValue = Fix(CDbl(Trim(EgainInput.Text)))
 				Call Int16ToByte(lngRegValue, DATA_BUFF)
 				sCommBuff(7) = DATA_BUFF(0)
 				sCommBuff(8) = DATA_BUFF(1)

@@ -215,10 +215,9 @@ Partial Friend Class frmMaintenance
             byteSendParam(5) = &H1                      'Num of res H
             byteSendParam(6) = &H2                      'Num of res L
             ReDim byteSendData(1)
-            ' CShort accepts -32768 to 32767 and rounds halves to even before Fix runs, so Fix has
-            ' nothing left to cut. "12.5" becomes 12 and "13.5" becomes 14. Text out of range or
-            ' not numeric throws.
-            intIndex = Fix(CShort(Trim(SaturateLevelInput.Text)))
+            ' Fix drops any fraction, so "12.5" and "12.7" become 12. Text outside -32768 to
+            ' 32767 or not numeric throws.
+            intIndex = Fix(CDbl(Trim(SaturateLevelInput.Text)))
             ' Int16ToByte fills byteSendData(0) and (1), copied in that order to bytes 7 and 8, so
             ' the device receives the bytes in the order Int16ToByte produces.
             Call Int16ToByte(intIndex, byteSendData)
@@ -282,8 +281,8 @@ Partial Friend Class frmMaintenance
             byteSendParam(5) = &H1                      'Num of res H
             byteSendParam(6) = &H2                      'Num of res L
             ReDim byteSendData(1)
-            ' Same CShort rounding and range as above: "-3.5" becomes -4.
-            intIndex = Fix(CShort(Trim(ReceiveBalanceInput.Text)))
+            ' Same Fix and range as above: "-3.5" becomes -3.
+            intIndex = Fix(CDbl(Trim(ReceiveBalanceInput.Text)))
             Call Int16ToByte(intIndex, byteSendData)
             byteSendParam(7) = byteSendData(0)
             byteSendParam(8) = byteSendData(1)
