@@ -469,6 +469,7 @@ PROC_ERR:
 
         'CSV形式，一行書き込み。空欄はコンマのとばし書き
         FileOpen(FileNumber, strFileName, OpenMode.Output)
+        Try
 
         sData = "[" & My.Resources.ResourceManager.GetString("str" & CStr(BASE + 3810)) & "]"
         PrintLine(FileNumber, sData)
@@ -487,7 +488,9 @@ PROC_ERR:
 
         Next
 
+        Finally
         FileClose(FileNumber)
+        End Try
     End Sub
     Private Sub SaveParameter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaveParameter.Click
         Dim bSuccess As Boolean

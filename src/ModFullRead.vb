@@ -153,6 +153,7 @@ Module ModFullRead
 		FileClose(1)
 		'クローズ
 		FileOpen(1, FileName, OpenMode.Append, OpenAccess.Default, OpenShare.Default)
+		Try
 		'[言語設定]
 		strPrint_Line = "[" & My.Resources.ResourceManager.GetString("str" & BASE + 7584) & "]"
 		PrintLine(1, strPrint_Line)
@@ -949,7 +950,9 @@ Module ModFullRead
 		strPrint_Line = strPrint_Line & ","
 		PrintLine(1, strPrint_Line)
 
+		Finally
 		FileClose(1)
+		End Try
 		ALL_FileSave = True
 	End Function
 

@@ -17,6 +17,7 @@ Partial Friend Class frmMaintenance
 
         FileNumber = FreeFile()
         FileOpen(FileNumber, strFileName, OpenMode.Output)
+        Try
         ' The header ends in two empty cells.
         strPrtData = "<" & _
                         My.Resources.ResourceManager.GetString("str" & CStr(BASE + 4070)) & ">,,"
@@ -110,7 +111,9 @@ Partial Friend Class frmMaintenance
 
         Next
 
+        Finally
         FileClose(FileNumber)
+        End Try
 
     End Sub
 
