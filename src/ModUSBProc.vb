@@ -388,11 +388,7 @@ SetOKEXIT:
 		execProcess = True
 		
 		'Retry回数を設定
-		If intFlag = 1 Then
-			intRetry = 0
-		Else
-			intRetry = 0
-		End If
+		intRetry = 0
 		
 		'データ送信メッセージのCRCを生成
 		makeCRC16((bytRequestMsg), (intReqMsgSize - 1), bytRequestMsg(intReqMsgSize), bytRequestMsg(intReqMsgSize - 1))
