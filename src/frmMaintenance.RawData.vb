@@ -11,7 +11,6 @@ Partial Friend Class frmMaintenance
         Dim i As Integer
         Dim dt As Date
         Dim xd As Integer
-        Dim yd As Integer
         Dim kk As Integer
 
 
@@ -37,12 +36,10 @@ Partial Friend Class frmMaintenance
                 ' The new date is only written to the file; the slot keeps its original values.
                 If kk > 24 Then
                     kk = kk - 24
-                    dt = DateSerial(gTdateBack(ii).wYear, gTdateBack(ii).wMonth, gTdateBack(ii).wDay)
                     ' The date has no time part, so its OLE Automation value is a whole day count
                     ' and the Integer keeps it exactly.
                     xd = dt.ToOADate()
                     dt = DateAdd(DateInterval.Day, 1, System.DateTime.FromOADate(xd))
-                    yd = dt.ToOADate()
                 End If
                 strPrtData = strPrtData & "," & CStr(dt.Year) & "/"
                 strPrtData = strPrtData & VB6.Format(dt.Month, "00") & "/"
