@@ -187,10 +187,7 @@ Partial Friend Class frmMaintenance
                 ' them.
                 Int16ToByte(CShort(wData), abytData) '#4071
             Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
-                MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
-                modifyStateButtonCtrl(Me, 1)
-                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                EndOnBadValue(ex)
                 Exit Sub
             End Try
 
@@ -297,10 +294,7 @@ Partial Friend Class frmMaintenance
                             wData = CInt(Trim(txtTestData.Text)) '#4071
                             Int16ToByte(CShort(wData), abytData) '#4071
                         Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
-                            MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
-                            modifyStateButtonCtrl(Me, 1)
-                            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                            Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                            EndOnBadValue(ex)
                             Exit Sub
                         End Try
 
@@ -357,10 +351,7 @@ Partial Friend Class frmMaintenance
                             wData = CInt(Trim(txtTrac.Text)) '#4071
                             Int16ToByte(CShort(wData), abytData) '#4071
                         Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
-                            MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
-                            modifyStateButtonCtrl(Me, 1)
-                            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                            Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
+                            EndOnBadValue(ex)
                             Exit Sub
                         End Try
 
@@ -432,6 +423,17 @@ Partial Friend Class frmMaintenance
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
 
+    End Sub
+
+    ''' <summary>
+    ''' Ends SetParameter2_Click on a text that is no number or does not fit a word: shows why and
+    ''' gives the buttons, cursor and status back as the handler's other exits do.
+    ''' </summary>
+    Private Sub EndOnBadValue(ByVal ex As Exception)
+        MsgBox(ex.Message, MsgBoxStyle.Critical, MSG_TITLE)
+        modifyStateButtonCtrl(Me, 1)
+        System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+        Me.StatusBar2.Items(0).Text = Now & " " & My.Resources.ResourceManager.GetString("str" & BASE + 7608) & " " & gstrModbusErr '#7608 Finish
     End Sub
 
 End Class
