@@ -286,9 +286,7 @@ Module Module3
                         Exit For
                     End If
 
-                Case 3
-                Case 4
-                Case 5
+                Case 3, 4, 5
                     If sErr = 1 Then
                         strDisp = My.Resources.ResourceManager.GetString("str" & CStr(BASE + 280))
                         Exit For
@@ -324,9 +322,7 @@ Module Module3
                         Exit For
                     End If
 
-                Case 11
-                Case 12
-                Case 13
+                Case 11, 12, 13
                     If sErr = 1 Then
                         strDisp = My.Resources.ResourceManager.GetString("str" & CStr(BASE + 330))
                         Exit For
@@ -350,9 +346,7 @@ Module Module3
                         Exit For
                     End If
 
-                Case 17
-                Case 18
-                Case 19
+                Case 17, 18, 19
                     If sErr = 1 Then
                         strDisp = My.Resources.ResourceManager.GetString("str" & CStr(BASE + 370))
                         Exit For

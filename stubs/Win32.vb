@@ -143,7 +143,7 @@ Public Module Win32
 	End Function
 
 	' Starts the command line (program, then its arguments) and fills hProcess/hThread/dwProcessId of the information.
-	Public Function CreateProcess(Of TStart As Structure, TInfo As Structure)(ByVal lpApplicationName As String, ByVal lpCommandLine As String, ByRef lpProcessAttributes As Long, ByRef lpThreadAttributes As Long, ByVal bInheritHandles As Integer, ByVal dwCreationFlags As Integer, ByRef lpEnvironment As Long, ByVal lpCurrentDriectory As String, ByRef lpStartupInfo As TStart, ByRef lpProcessInformation As TInfo) As Integer
+	Public Function CreateProcess(Of TStart As Structure, TInfo As Structure)(ByVal lpApplicationName As String, ByVal lpCommandLine As String, ByRef lpProcessAttributes As Long, ByRef lpThreadAttributes As Long, ByVal bInheritHandles As Integer, ByVal dwCreationFlags As Integer, ByVal lpEnvironment As Long, ByVal lpCurrentDriectory As String, ByRef lpStartupInfo As TStart, ByRef lpProcessInformation As TInfo) As Integer
 		Dim cmd As String = lpCommandLine.Trim()
 		Dim exe, args As String
 		If cmd.StartsWith("""") Then
