@@ -550,6 +550,7 @@ Read_All_Logger_Mem_ERROR:
         Dim RetFlg As Boolean
 
         RetFlg = execProcess(activeDataSend, Sendlen, activeDataRecv, Recvlen, 0)
+        Write_Logger_Mem = True
 
         If RetFlg Then
             If Not checkWriteWord(activeDataRecv, Mode, 1) Then
@@ -575,9 +576,6 @@ Read_All_Logger_Mem_ERROR:
             Write_Logger_Mem = False
 
         End If
-
-
-        Write_Logger_Mem = True
 
     End Function
 
@@ -771,11 +769,10 @@ Read_All_Logger_Mem_ERROR:
 
         activeDataSend(3) = 170
 
-        activeDataSend(4) = 0
+        ' The record number is the register's word: high byte, then low byte.
+        activeDataSend(4) = CByte(Log_Num \ 256)
 
-        ' CByte throws OverflowException outside 0..255, so Log_Num must stay in that range. Only
-        ' the low byte of the register is set; byte 4 is always 0.
-        activeDataSend(5) = CByte(Log_Num)
+        activeDataSend(5) = CByte(Log_Num Mod 256)
 
         Const Recvlen As Short = 7
 
@@ -827,7 +824,7 @@ Read_All_Logger_Mem_ERROR:
 
                     MesNum = 7576
 
-                    Call Control_Switch(Ret_Val, MesNum)
+                    Me.Invoke(Sub() Control_Switch(Ret_Val, MesNum))
 
                     Check_Ret6 = False
 
@@ -849,7 +846,7 @@ Read_All_Logger_Mem_ERROR:
 
                 MesNum = 7576
 
-                Call Control_Switch(Ret_Val, MesNum)
+                Me.Invoke(Sub() Control_Switch(Ret_Val, MesNum))
 
                 Device_Close()
 
@@ -1141,9 +1138,9 @@ ErrHandler:
         If Not Device_Open() Then
 
             MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 3950), CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), Nothing)
-            Call modifyStateButtonCtrl(Me, 1)
+            Me.Invoke(Sub() modifyStateButtonCtrl(Me, 1))
             Cursor.Current = Cursors.Default
-            MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 3950)
+            Me.Invoke(Sub() MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 3950))
             Exit Function
         End If
 
@@ -1235,7 +1232,7 @@ ErrHandler:
 Read_Logger_File_ERROR:
 
         If (Read_Logger_File = True) Then
-            MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 7576) + " " + gstrModbusErr
+            Me.Invoke(Sub() MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 7576) + " " + gstrModbusErr)
         End If
 
         Exit Function
@@ -1243,7 +1240,7 @@ Read_Logger_File_ERROR1:
         MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 7513) & My.Resources.ResourceManager.GetString("str" & BASE + 7574), MsgBoxStyle.OkOnly, MSG_TITLE)
         Write_Logger_Mem(RetVal, 0)
 
-        MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 7576) + " " + gstrModbusErr
+        Me.Invoke(Sub() MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 7576) + " " + gstrModbusErr)
 
 
     End Function
@@ -1299,8 +1296,9 @@ Read_Logger_File_ERROR1:
 
             RetFlg = execProcess(activeDataSend, Sendlen, activeDataRecv, Recvlen, 2)
 
-            If activeDataRecv(2) = 0 Then
-                FileClose(1)
+            ' An empty block ends the read; a failed read leaves the buffer empty too, and goes to
+            ' the failure branch below.
+            If RetFlg And activeDataRecv(2) = 0 Then
                 Exit For
             End If
 
@@ -1337,9 +1335,9 @@ Read_Logger_File_ERROR1:
                 End If
 
             Else
+                MsgBox(My.Resources.ResourceManager.GetString("str" & BASE + 7513) & My.Resources.ResourceManager.GetString("str" & BASE + 7574), MsgBoxStyle.OkOnly, MSG_TITLE)
                 Write_Logger_Mem(PRTS, 0)
-                FileClose(1)
-                Exit Function
+                Exit For
             End If
 
             i_1024 = CShort(i_1024 + 128)
@@ -1509,7 +1507,7 @@ Get_WaveData_End:
             Call modifyStateButtonCtrl(Me, 1)
             Cursor.Current = Cursors.Default
             MDIForm1.StatusBar1.Items(0).Text = CType(Now, String) + " " + My.Resources.ResourceManager.GetString("str" & BASE + 3950)
-            Exit Function
+            Return -1
         End If
 
         ' Sequence: 65535, write 32769 and check the echo, read 65535 once, write 32771 and check
@@ -1535,8 +1533,6 @@ Get_WaveData_End:
                                             RetFlg = Read_Logger_Mem(Ret_Val)
                                             If RetFlg Then
                                                 If Ret_Val = 65532 Then
-                                                    ' txtLoggerNum must hold a number in 0..255 for
-                                                    ' Set_LoggerNUM.
                                                     If Not Set_LoggerNUM(CType(txtLoggerNum.Text, Integer), My.Resources.ResourceManager.GetString("str" & BASE + 7513) & My.Resources.ResourceManager.GetString("str" & BASE + 7574)) Then
                                                         GoTo Read_Logger_File_ERROR
                                                     End If
@@ -1726,9 +1722,7 @@ Read_Logger_File_ERROR:
         Dim worker As System.ComponentModel.BackgroundWorker
         worker = CType(sender, System.ComponentModel.BackgroundWorker)
 
-        ' Default form instances are per thread: this thread's MDIForm1 (status bar, buttons) is made the one the user
-        ' sees, instead of a new hidden one of its own.
-        My.Forms.m_MDIForm1 = CType(Me.MdiParent, MDIForm1)
+        ' Read_Logger_File runs on this thread; what it changes on the screen goes through Me.Invoke.
 
         Dim Loopstr As Long
 

@@ -118,8 +118,8 @@ Public Class LoggerTests
 					   Assert.Equal({"The file already exists. Overwrite it?"}, d.Messages)
 					   Assert.Equal("Data size : 6 KB/Estimated time : 5 s", sizeShown)
 					   Assert.Equal(Record2, System.IO.File.ReadAllText(file))
-					   ' The worker's own status reaches the main window the user sees.
-					   Assert.EndsWith("Logger data reading finished. ", fromWorker)
+					   ' The worker changes the main window's status only through the screen's own thread.
+					   Assert.Null(fromWorker)
 					   Assert.EndsWith("Logger data reading finished. ", App.MDIForm1.StatusBar1.Items(0).Text)
 					   AssertScreenBack(f)
 					   CloseLogger()
