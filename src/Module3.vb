@@ -49,6 +49,9 @@ Module Module3
         '#### 有効な有効データ配列を宣言 #### =>ＯＰでソート処理中に使用する
         '   273
         <VBFixedArray(256)> Dim dblData() As Double
+        ' The flow and RAS of the same reading, so that the sort keeps them with its date.
+        Dim sFlow As String
+        Dim sRas As String
         Public Sub Initialize()
             '   273
             ReDim dblData(256)

@@ -735,9 +735,9 @@ Partial Friend Class form10
 
 			ElseIf gtDop_Syosai_Disp.SokusenSelect.sData = "1" Then
 				''DOWN計測
-				.SuccessRateInput.Text = gtDop_Syosai_Disp.Sokusen_U.Seiko.sData
-				.PowerInput.Text = gtDop_Syosai_Disp.Sokusen_U.Pawer.sData
-				.StandardDivInput.Text = gtDop_Syosai_Disp.Sokusen_U.Hyojun.sData
+				.SuccessRateInput.Text = gtDop_Syosai_Disp.Sokusen_D.Seiko.sData
+				.PowerInput.Text = gtDop_Syosai_Disp.Sokusen_D.Pawer.sData
+				.StandardDivInput.Text = gtDop_Syosai_Disp.Sokusen_D.Hyojun.sData
 			End If
 			.cmbSensorMode.SelectedIndex = IIf(gtDop_Syosai_Disp.Sensor_Connect.sData = "", -1, gtDop_Syosai_Disp.Sensor_Connect.sData) '' 2010.02.02
 			.txtFluidTemp.Text = gtDop_Syosai_Disp.Ryutai_Temp.sData

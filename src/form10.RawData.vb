@@ -270,6 +270,8 @@ Partial Friend Class form10
 					ReDim Preserve SortData_Dop(n)
 					SortData_Dop(n).Initialize()
 					SortData_Dop(n).sDate = Temp
+					SortData_Dop(n).sFlow = gsFlowDataBack(n)
+					SortData_Dop(n).sRas = gsRasDataBack(n)
 						
 					' dblData is 1-based. The first half comes from source channels 1 to N/2, and
 					' the second half from glChannelNo + 1 onward, stored from position N/2 + 1.
@@ -374,9 +376,9 @@ Partial Friend Class form10
 					End Select
 				
 				Next
-				Temp = Temp & "," & gsFlowDataBack(n)
+				Temp = Temp & "," & SortData_Dop(n).sFlow
 				' The leading apostrophe makes spreadsheet tools keep the RAS value as text.
-				Temp = Temp & ",'" & gsRasDataBack(n)
+				Temp = Temp & ",'" & SortData_Dop(n).sRas
 				PrintLine(1, Temp)
 
 				frmWait.pbWait.Value = n + 1

@@ -1,5 +1,6 @@
 ' The Flow velocity screen (form10): velocity profile and its file, graph settings, Doppler parameters, operating info.
 Imports System.IO
+Imports System.Reflection
 
 Public Class FlowVelocityTests
 
@@ -29,7 +30,7 @@ Public Class FlowVelocityTests
 	Private Shared Sub Measure(ByVal f As Global.DORVALIN.form10)
 		Dim profile = f.C1Chart1.ChartGroups(0).ChartData.SeriesList(0)
 		Assert.Empty(Dialogs.Run(Sub() f.VProfileStartButton.PerformClick()).Messages)
-		Assert.True(WaitFor(Function() profile.Y.Count > 0, 10), "no profile drawn")
+		Assert.True(WaitFor(Function() profile.Y.Count > 0 AndAlso gintDataTraceCount > 1, 10), "no profile drawn")
 		f.VProfileStopButton.PerformClick()
 		Assert.True(WaitFor(Function() Not f.CycleTimer.Enabled, 5))
 	End Sub
@@ -67,8 +68,15 @@ Public Class FlowVelocityTests
 						' Nothing measured yet: nothing to save.
 						Assert.Equal({Res(4520)}, Dialogs.Run(Sub() f.VProfileSaveButton.PerformClick()).Messages)
 						Measure(f)
+						' Readings out of time order (as after the buffer wraps): each stays with its own flow.
+						Dim field = Function(name As String) GetType(Global.DORVALIN.form10).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+						Dim times = CType(field("gTdateBack"), SYSTEMTIME())
+						times(0).wYear += 1S
+						CType(field("gsFlowDataBack"), String())(0) = "1.5"
 						Assert.Empty(Dialogs.Run(Sub() f.VProfileSaveButton.PerformClick(), file).Messages)
 						Dim lines() As String = System.IO.File.ReadAllLines(file)
+						Dim last() As String = lines(lines.Length - 1).Split(","c)
+						Assert.Equal({CStr(times(0).wYear), "1.5"}, {last(0).Substring(0, 4), last(254)})
 						Assert.StartsWith("<Flow velocity profile data>,,", lines(0))
 						' Row 5 on: date, an empty column, 126 + 126 channel values, flow, RAS.
 						Dim row() As String = lines(4).Split(","c)
@@ -170,6 +178,16 @@ Public Class FlowVelocityTests
 							Dialogs.Run(Sub() f.SetParameter.PerformClick())
 						End Try
 						Assert.Equal(128, HoldingWord(&H1F4))
+						' The judgment values typed for the downstream line are shown again on reopening.
+						f.chkJudgment.CheckState = CheckState.Checked
+						f.optMeasureD.Checked = True
+						f.SuccessRateInput.Text = "95"
+						f.Close()
+						App.MDIForm1.CmdFlowVelocity.PerformClick()
+						Assert.True(WaitFor(Function() App.form10.Visible, 5))
+						Assert.True(App.form10.optMeasureD.Checked)
+						Assert.Equal("95", App.form10.SuccessRateInput.Text)
+						App.form10.optMeasureU.Checked = True
 					End Sub)
 	End Sub
 
